@@ -1,6 +1,24 @@
 Partial Public Class frmCer_ConsultaDiasReg
     Inherits System.Windows.Forms.Form
 
+#Region " Variables de trabajo "
+
+    Dim claExhibeLogo As New claseExhibeLogo
+    Dim cnnBDCer As New SqlClient.SqlConnection
+    Dim cmdCer As New SqlClient.SqlCommand
+    Dim dapCer As New SqlClient.SqlDataAdapter
+    Dim darCer As SqlClient.SqlDataReader
+    Dim strPrm As String
+    'Vector de días registrados: 12 meses x 31 días
+    Dim strVec As String
+    Dim ctrlChk(372) As CheckBox
+    Dim intMax As Integer = 372
+    Dim intI As Integer
+    Dim MsgErr(10) As String
+    Dim bolError As Boolean
+
+#End Region
+
     Private Sub frmCer_ConsultaDiasReg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Exhibir el logotipo
         claExhibeLogo.clase_ExhibeLogo()

@@ -1,0 +1,3 @@
+Public Class frmCer_ImpReportes
+    Inherits System.Windows.Forms.Form
+End Class
