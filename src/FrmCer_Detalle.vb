@@ -150,14 +150,14 @@ Partial Public Class FrmCer_Detalle
     End Sub
 
     Private Sub grdCdx_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCdx.Click
-        If grdCdx.CurrentRowIndex <> -1 Then
+        If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
             grdCdx.Select(grdCdx.CurrentRowIndex)
         End If
     End Sub
 
     Private Sub grdCdx_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCdx.DoubleClick
 
-        If grdCdx.CurrentRowIndex <> -1 Then
+        If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
             grdCdx.Select(grdCdx.CurrentRowIndex)
         End If
 
@@ -303,7 +303,7 @@ Partial Public Class FrmCer_Detalle
         ' Procesa grid del cuadro de búsqueda
         Ejecuta_Proceso()
         grdCdx.DataSource = davCdx
-        If grdCdx.CurrentRowIndex <> -1 Then
+        If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
             grdCdx.Select(0)
         End If
     End Sub
@@ -392,7 +392,7 @@ Partial Public Class FrmCer_Detalle
                 davCdx = New DataView
                 davCdx = dasCdx.Tables("tblGrid").DefaultView
                 grdCdx.DataSource = davCdx
-                If grdCdx.CurrentRowIndex <> -1 Then
+                If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
                     grdCdx.Select(0)
                 End If
             End If

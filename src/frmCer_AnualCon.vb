@@ -177,13 +177,13 @@ Public Class frmCer_AnualCon
 
   Private Sub grdCdx_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCdx.Click
     ' A click highlights the whole current row, and an empty grid is ignored.
-    If grdCdx.CurrentRowIndex <> -1 Then
+    If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
       grdCdx.Select(grdCdx.CurrentRowIndex)
     End If
   End Sub
 
   Private Sub grdCdx_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCdx.DoubleClick
-    If grdCdx.CurrentRowIndex <> -1 Then
+    If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
       grdCdx.Select(grdCdx.CurrentRowIndex)
     End If
   End Sub
@@ -317,7 +317,7 @@ Public Class frmCer_AnualCon
     grdCdx.DataSource = davCdx
     ' Row 0 is selected only when the view has a current row. An empty result leaves
     ' CurrentRowIndex at -1.
-    If grdCdx.CurrentRowIndex <> -1 Then
+    If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
       grdCdx.Select(0)
     End If
   End Sub
@@ -367,7 +367,7 @@ Public Class frmCer_AnualCon
           davCdx = dasCdx.Tables("tblGrid").DefaultView
           grdCdx.DataSource = davCdx
 
-          If grdCdx.CurrentRowIndex <> -1 Then
+          If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
             grdCdx.Select(0)
           End If
         End If
@@ -394,7 +394,7 @@ Public Class frmCer_AnualCon
           davCdx = dasCdx.Tables("tblGrid").DefaultView
           grdCdx.DataSource = davCdx
 
-          If grdCdx.CurrentRowIndex <> -1 Then
+          If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
             grdCdx.Select(0)
           End If
         End If

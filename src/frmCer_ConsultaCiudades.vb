@@ -51,13 +51,13 @@ Partial Public Class frmCer_ConsultaCiudades
 	End Sub
 	
 	Private Sub grdCiudad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCiudad.Click
-        If grdCiudad.CurrentRowIndex <> -1 Then
+        If grdCiudad.CurrentRowIndex <> -1 AndAlso grdCiudad.BindingContext(grdCiudad.DataSource).Count > 0 Then
             grdCiudad.Select(Me.grdCiudad.CurrentRowIndex)
         End If
     End Sub
 	
 	Private Sub grdCiudad_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCiudad.DoubleClick
-        If grdCiudad.CurrentRowIndex <> -1 Then
+        If grdCiudad.CurrentRowIndex <> -1 AndAlso grdCiudad.BindingContext(grdCiudad.DataSource).Count > 0 Then
             Call Asigna_campos()
 
             Me.Close()
@@ -106,7 +106,7 @@ Partial Public Class frmCer_ConsultaCiudades
                 grdCiudad.DataSource = davCiudad
 
                 ' An empty result leaves the index at -1, so no row is selected.
-                If grdCiudad.CurrentRowIndex <> -1 Then
+                If grdCiudad.CurrentRowIndex <> -1 AndAlso grdCiudad.BindingContext(grdCiudad.DataSource).Count > 0 Then
                     grdCiudad.Select(0)
                 End If
 

@@ -405,7 +405,7 @@ Public Class frmCer_ConsultaClientes
 
     'Selecciona renglón del grid.
     Private Sub grdCliente_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCliente.Click
-        If grdCliente.CurrentRowIndex <> -1 Then
+        If grdCliente.CurrentRowIndex <> -1 AndAlso grdCliente.BindingContext(grdCliente.DataSource).Count > 0 Then
             ' Highlights the whole current row on a single click.
             grdCliente.Select(grdCliente.CurrentRowIndex)
         End If
@@ -416,7 +416,7 @@ Public Class frmCer_ConsultaClientes
     Private Sub grdCliente_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCliente.DoubleClick
         ' -1 means no current row, for example an empty filtered view; the double click then does
         ' nothing.
-        If grdCliente.CurrentRowIndex <> -1 Then
+        If grdCliente.CurrentRowIndex <> -1 AndAlso grdCliente.BindingContext(grdCliente.DataSource).Count > 0 Then
             ' The caller reads the chosen key from modClaveCer after this form closes.
             Asigna_campos()
 
@@ -442,7 +442,7 @@ Public Class frmCer_ConsultaClientes
         '----------------------------------------------------------------------------------------------------
         grdCliente.DataSource = davCliente
         ' Selects only when the view has a current row; an empty result leaves nothing selected.
-        If grdCliente.CurrentRowIndex <> -1 Then
+        If grdCliente.CurrentRowIndex <> -1 AndAlso grdCliente.BindingContext(grdCliente.DataSource).Count > 0 Then
             grdCliente.Select(0)
         End If
     End Sub
@@ -837,7 +837,7 @@ Public Class frmCer_ConsultaClientes
                 grdCliente.DataSource = davCliente
 
                 'Marca primer renglón en grid.
-                If grdCliente.CurrentRowIndex <> -1 Then
+                If grdCliente.CurrentRowIndex <> -1 AndAlso grdCliente.BindingContext(grdCliente.DataSource).Count > 0 Then
                     grdCliente.Select(0)
                 End If
             End If

@@ -80,7 +80,7 @@ Public Class frmCer_ConsultaEstados
     Private Sub grdEstado_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdEstado.Click
 
         ' Si el renglón seleccionado tiene información
-        If grdEstado.CurrentRowIndex <> -1 Then
+        If grdEstado.CurrentRowIndex <> -1 AndAlso grdEstado.BindingContext(grdEstado.DataSource).Count > 0 Then
             grdEstado.Select(grdEstado.CurrentRowIndex)
         End If
 
@@ -89,7 +89,7 @@ Public Class frmCer_ConsultaEstados
     Private Sub grdEstado_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdEstado.DoubleClick
 
         ' Si el renglón seleccionado tiene información
-        If grdEstado.CurrentRowIndex <> -1 Then
+        If grdEstado.CurrentRowIndex <> -1 AndAlso grdEstado.BindingContext(grdEstado.DataSource).Count > 0 Then
             'insertar click
             Asigna_campos()
             Me.Close()
@@ -153,7 +153,7 @@ Public Class frmCer_ConsultaEstados
                 grdEstado.DataSource = davEstado
 
                 ' Proceso de registro seleccionado
-                If grdEstado.CurrentRowIndex <> -1 Then
+                If grdEstado.CurrentRowIndex <> -1 AndAlso grdEstado.BindingContext(grdEstado.DataSource).Count > 0 Then
                     grdEstado.Select(0)
                 End If
 

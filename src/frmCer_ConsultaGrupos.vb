@@ -66,13 +66,13 @@ Public Class frmCer_ConsultaGrupos
 
     Private Sub grdGrupo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdGrupo.Click
         ' CurrentRowIndex is -1 when the grid has no rows.
-        If grdGrupo.CurrentRowIndex <> -1 Then
+        If grdGrupo.CurrentRowIndex <> -1 AndAlso grdGrupo.BindingContext(grdGrupo.DataSource).Count > 0 Then
             grdGrupo.Select(grdGrupo.CurrentRowIndex)
         End If
     End Sub
 
     Private Sub grdGrupo_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdGrupo.DoubleClick
-        If grdGrupo.CurrentRowIndex <> -1 Then
+        If grdGrupo.CurrentRowIndex <> -1 AndAlso grdGrupo.BindingContext(grdGrupo.DataSource).Count > 0 Then
             Call Asigna_campos()
             Me.Close()
         End If
@@ -109,7 +109,7 @@ Public Class frmCer_ConsultaGrupos
                 davGrupo = New DataView
                 davGrupo = dasGrupo.Tables("grdGrupo").DefaultView
                 grdGrupo.DataSource = davGrupo
-                If grdGrupo.CurrentRowIndex <> -1 Then
+                If grdGrupo.CurrentRowIndex <> -1 AndAlso grdGrupo.BindingContext(grdGrupo.DataSource).Count > 0 Then
                     grdGrupo.Select(0)
                 End If
             End If

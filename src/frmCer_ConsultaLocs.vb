@@ -97,7 +97,7 @@ Public Class frmCer_ConsultaLocs
     Private Sub grdLoc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdLoc.Click
 
         ' An empty grid has no current row.
-        If grdLoc.CurrentRowIndex = -1 Then
+        If grdLoc.CurrentRowIndex = -1 OrElse grdLoc.BindingContext(grdLoc.DataSource).Count = 0 Then
         Else
             grdLoc.Select(grdLoc.CurrentRowIndex)
 
@@ -106,7 +106,7 @@ Public Class frmCer_ConsultaLocs
     End Sub
 
     Private Sub grdLoc_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdLoc.DoubleClick
-        If grdLoc.CurrentRowIndex = -1 Then
+        If grdLoc.CurrentRowIndex = -1 OrElse grdLoc.BindingContext(grdLoc.DataSource).Count = 0 Then
             Exit Sub
         End If
 
@@ -177,7 +177,7 @@ Public Class frmCer_ConsultaLocs
                 grdLoc.DataSource = davLoc
 
                 ' Exhibir primer registro
-                If grdLoc.CurrentRowIndex = -1 Then
+                If grdLoc.CurrentRowIndex = -1 OrElse grdLoc.BindingContext(grdLoc.DataSource).Count = 0 Then
                 Else
                     grdLoc.Select(0)
 

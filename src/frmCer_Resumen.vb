@@ -166,14 +166,14 @@ Public Class frmCer_Resumen
     ''' Selects the whole current row; -1 means there is none.
     ''' </summary>
     Private Sub grdCdx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grdCdx.Click
-        If grdCdx.CurrentRowIndex <> -1 Then
+        If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
             grdCdx.Select(grdCdx.CurrentRowIndex)
         End If
     End Sub
 
     'Evento DoubleClick del grdCdx
     Private Sub grdCdx_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grdCdx.DoubleClick
-        If grdCdx.CurrentRowIndex <> -1 Then
+        If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
             grdCdx.Select(grdCdx.CurrentRowIndex)
         End If
     End Sub
@@ -329,7 +329,7 @@ Public Class frmCer_Resumen
         grdCdx.DataSource = davCdx
         ' After refiltering, this moves to the first row, but only when the grid has a current
         ' row.
-        If grdCdx.CurrentRowIndex <> -1 Then
+        If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
             grdCdx.Select(0)
         End If
 
@@ -394,7 +394,7 @@ Public Class frmCer_Resumen
                 ' Calcula_totales work on the same rows.
                 davCdx = dasCdx.Tables("tblGrid").DefaultView
                 grdCdx.DataSource = davCdx
-                If grdCdx.CurrentRowIndex <> -1 Then
+                If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
                     grdCdx.Select(0)
                 End If
             End If

@@ -3,11 +3,13 @@ Option Explicit On
 Imports System.Configuration
 Imports System.Data.SqlClient
 
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("RenbeVo.Tests")>
+
 ''' <summary>
 ''' Variables globales del sistema de Certificados y su arranque (Sub Main). La configuración
 ''' (servidor, bases de datos, carpetas, usuario) se lee de appSettings del archivo .config.
 ''' </summary>
-Module modGlobales
+Public Module modGlobales
 
 #Region " Variables globales "
 

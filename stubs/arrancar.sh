@@ -26,3 +26,8 @@ if [ -z "$DISPLAY" ]; then
     pgrep -f "Xvfb :99" >/dev/null || (Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
     export DISPLAY=:99
 fi
+# Datos de muestra en la base de certificados del año en curso: cargar_muestra
+cargar_muestra() {
+    dotnet "$RAIZ"/stubs/SqlServidor/bin/Debug/net10.0/SqlServidor.dll cargar /var/lib/renbevo/SierraBD/Cer "$RAIZ/sql" \
+        "Host=127.0.0.1;Port=5432;Username=renbevo;Password=renbevo" "BDCer_Sierra_${1:-$(date +%Y)}" "$RAIZ/stubs/Muestra.sql"
+}

@@ -11,6 +11,7 @@ Imports Npgsql
 ''' TDS 7.4 mínimo en 127.0.0.1 que atiende al SqlClient del programa sin cambios y pasa cada
 ''' sentencia a PostgreSQL (Npgsql): una base de PostgreSQL por cada base de SQL Server.
 ''' Uso: SqlServidor puerto carpetaCer carpetaSql "Host=...;Username=...;Password=..."
+''' Carga de un guión (datos de muestra): SqlServidor cargar carpetaCer carpetaSql cadenaPg BaseDatos archivo.sql
 ''' </summary>
 Module modServidor
 
@@ -38,6 +39,12 @@ Module modServidor
                 If Not dicNombres.ContainsKey(mtcNombre.Value) Then dicNombres(mtcNombre.Value) = mtcNombre.Value
             Next
         Next
+
+        If args(0) = "cargar" Then
+            Preparar_BD(args(4))
+            Ejecutar_Pg(args(4), File.ReadAllText(args(5)))
+            Exit Sub
+        End If
 
         lisServidor = New TcpListener(IPAddress.Loopback, CInt(args(0)))
         lisServidor.Start()
