@@ -240,6 +240,7 @@ Public Class clsSesion
         Dim colParametros As New List(Of NpgsqlParameter)
         Dim strNombre As String
         Dim objValor As Object
+        Dim intNumero As Integer
         intPos += 2
         If intLargo = &HFFFF Then
             intPos += 2
@@ -253,17 +254,15 @@ Public Class clsSesion
             strNombre = Encoding.Unicode.GetString(bytDatos, intPos + 1, intLargo * 2).TrimStart("@"c)
             intPos += 1 + intLargo * 2 + 1
             objValor = Leer_Valor(bytDatos, intPos)
-            If strSql Is Nothing Then
+            intNumero += 1
+            If intNumero = 1 Then
                 strSql = objValor
-            ElseIf colParametros.Count = 0 And strNombre.ToLowerInvariant = "params" Then
-                colParametros.Add(Nothing)
-            Else
+            ElseIf intNumero > 2 Then
                 Dim parPg As New NpgsqlParameter(strNombre, If(objValor, DBNull.Value))
                 If TypeOf objValor Is String Or objValor Is Nothing Then parPg.NpgsqlDbType = NpgsqlDbType.Unknown
                 colParametros.Add(parPg)
             End If
         Loop
-        If colParametros.Count > 0 AndAlso colParametros(0) Is Nothing Then colParametros.RemoveAt(0)
         Ejecutar(strSql, colParametros, True)
     End Sub
 
