@@ -6,7 +6,7 @@ Imports RenbeVo
 Public Class PruebaCatalogos
 
     Private Function Bitacora(ByVal strTipoMov As String, ByVal strTexto As String) As Integer
-        Return CInt(Consulta("SELECT COUNT(*) FROM CerSeguridad WHERE CerSeguridad_Tipo = '" + strTipoMov + _
+        Return CInt(Consulta("SELECT COUNT(*) FROM CerSeguridad WHERE CerSeguridad_Tipo LIKE '" + strTipoMov + _
             "' AND CerSeguridad_Actividad LIKE '%" + strTexto + "%'"))
     End Function
 
@@ -40,6 +40,111 @@ Public Class PruebaCatalogos
         Boton(frm.tbaPrincipal, 14)
         Assert.Contains("Ya está asignado a una ciudad", colMensajes(0))
         Assert.Equal(1, Consulta("SELECT COUNT(*) FROM CerEstado WHERE CerEstado_ClaveEstado = '001'"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Ciudades_AltaConEstadoDeLaConsultaCambioYBaja()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_AltaCiudades)()
+        frm.txtClaveCiudad.Text = "009"
+        frm.cstrCiudad.Text = "Zapopan"
+        AccionDialogo = Elegir("grdEstado", "CerEstado_ClaveEstado", "002")
+        frm.cmnConEdo.PerformClick()
+        Assert.Equal("002", frm.cstrClaveEstado.Text)
+        Boton(frm.tbaPrincipal, 10)
+        Assert.Equal("Zapopan002", Consulta("SELECT CerCiudad_Ciudad || CerCiudad_ClaveEstado FROM CerCiudad WHERE CerCiudad_ClaveCiudad = '009'"))
+        frm.txtClaveCiudad.Text = "009"
+        frm.cstrCiudad.Text = "Zapopan Centro"
+        Boton(frm.tbaPrincipal, 10)
+        Assert.Equal("Zapopan Centro", Consulta("SELECT CerCiudad_Ciudad FROM CerCiudad WHERE CerCiudad_ClaveCiudad = '009'"))
+        frm.txtClaveCiudad.Text = "009"
+        Boton(frm.tbaPrincipal, 14)
+        Assert.Equal(0, Consulta("SELECT COUNT(*) FROM CerCiudad WHERE CerCiudad_ClaveCiudad = '009'"))
+        Assert.Equal(3, Bitacora("_", "Ciudad, 009"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Ciudades_BajaNegadaSiUnCertificadoViveAhi()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_AltaCiudades)()
+        frm.txtClaveCiudad.Text = "001"
+        Boton(frm.tbaPrincipal, 14)
+        Assert.Contains("Ya está asignado a un certificado", colMensajes(0))
+        Assert.Equal(1, Consulta("SELECT COUNT(*) FROM CerCiudad WHERE CerCiudad_ClaveCiudad = '001'"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Grupos_AltaCambioYBaja()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_AltaGrupos)()
+        frm.txtClaveGrupo.Text = "C01"
+        frm.cstrGrupo.Text = "Socios"
+        Boton(frm.tbaPrincipal, 10)
+        frm.txtClaveGrupo.Text = "C01"
+        Assert.Equal("Socios", frm.cstrGrupo.Text)
+        frm.cstrGrupo.Text = "Socios fundadores"
+        Boton(frm.tbaPrincipal, 10)
+        Assert.Equal("Socios fundadores", Consulta("SELECT CerGrupo_Grupo FROM CerGrupo WHERE CerGrupo_ClaveGrupo = 'C01'"))
+        frm.txtClaveGrupo.Text = "C01"
+        Boton(frm.tbaPrincipal, 14)
+        Assert.Equal(0, Consulta("SELECT COUNT(*) FROM CerGrupo WHERE CerGrupo_ClaveGrupo = 'C01'"))
+        Assert.Equal(3, Bitacora("_", "Grupo, C01"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Grupos_BajaNegadaSiUnCertificadoPertenece()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_AltaGrupos)()
+        frm.txtClaveGrupo.Text = "A01"
+        Boton(frm.tbaPrincipal, 14)
+        Assert.Contains("Ya está asignado a un certificado", colMensajes(0))
+        Assert.Equal(1, Consulta("SELECT COUNT(*) FROM CerGrupo WHERE CerGrupo_ClaveGrupo = 'A01'"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Localizaciones_ClaveDeTresDigitosAltaCambioYBaja()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_AltaLoc)()
+        frm.txtClave.Text = "7"
+        Tecla(frm.txtClave, Keys.Enter)
+        Assert.Equal("007", frm.txtClave.Text)
+        frm.cstrLoc.Text = "Sierra Sur"
+        frm.cStrUrl.Text = "sur.sierra.local"
+        Boton(frm.tbaPrincipal, 10)
+        Assert.Equal("Sierra Sur|sur.sierra.local|0|" + StrDup(372, "0"), Consulta( _
+            "SELECT CerLoc_Nombre || '|' || CerLoc_Url || '|' || CerLoc_Sta || '|' || CerLoc_Vec FROM CerLoc WHERE CerLoc_Clave = '007'"))
+        frm.txtClave.Text = "007"
+        frm.cstrLoc.Text = "Sierra Poniente"
+        Boton(frm.tbaPrincipal, 10)
+        Assert.Equal("Sierra Poniente", Consulta("SELECT CerLoc_Nombre FROM CerLoc WHERE CerLoc_Clave = '007'"))
+        frm.txtClave.Text = "007"
+        Boton(frm.tbaPrincipal, 14)
+        Assert.Equal(0, Consulta("SELECT COUNT(*) FROM CerLoc WHERE CerLoc_Clave = '007'"))
+        Assert.Equal(3, Bitacora("_", "007"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Localizaciones_UnaSolaLocalYBajaNegadaConDiasRegistrados()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_AltaLoc)()
+        frm.txtClave.Text = "002"
+        frm.chkSta.Checked = True
+        Assert.Equal("Ya existe otra localización (local)", colMensajes(0))
+        Assert.False(frm.chkSta.Checked)
+        Ejecutar_Sql("UPDATE CerLoc SET CerLoc_Sta = '0'")
+        frm.chkSta.Checked = True
+        Assert.Equal("(local)", frm.cStrUrl.Text)
+        Boton(frm.tbaPrincipal, 12)
+        frm.txtClave.Text = "001"
+        Boton(frm.tbaPrincipal, 14)
+        Assert.Contains("Ya tiene días registrados", colMensajes(1))
+        Assert.Equal(1, Consulta("SELECT COUNT(*) FROM CerLoc WHERE CerLoc_Clave = '001'"))
         frm.Close()
     End Sub
 

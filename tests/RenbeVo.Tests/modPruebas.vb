@@ -90,6 +90,26 @@ Public Module modPruebas
         Invocar(ctlDestino, "OnKeyUp", New KeyEventArgs(keyTecla))
     End Sub
 
+    ''' <summary>
+    ''' En una consulta abierta: pone la rejilla en el renglón cuya columna tiene el valor y
+    ''' oprime Insertar (o da doble clic en la rejilla).
+    ''' </summary>
+    Public Function Elegir(ByVal strRejilla As String, ByVal strColumna As String, ByVal strValor As String, _
+        Optional ByVal intInsertar As Integer = 2, Optional ByVal bolDobleClic As Boolean = False) As Action(Of Form)
+        Return Sub(frmConsulta As Form)
+                   Dim grdConsulta As DataGrid = frmConsulta.Controls.Find(strRejilla, True)(0)
+                   Dim davConsulta As DataView = grdConsulta.DataSource
+                   For intFila As Integer = 0 To davConsulta.Count - 1
+                       If davConsulta(intFila)(strColumna).ToString.Trim = strValor Then grdConsulta.CurrentRowIndex = intFila
+                   Next
+                   If bolDobleClic Then
+                       Invocar(grdConsulta, "OnDoubleClick", EventArgs.Empty)
+                   Else
+                       Boton(frmConsulta.Controls.Find("tbaPrincipal", True)(0), intInsertar)
+                   End If
+               End Sub
+    End Function
+
     Private Sub tmrVigilante_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrVigilante.Tick
         Dim colFormas As New List(Of Form)
         For Each frmAbierta As Form In Application.OpenForms

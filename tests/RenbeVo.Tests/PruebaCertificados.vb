@@ -1,0 +1,74 @@
+Option Strict Off
+Option Explicit On
+Imports RenbeVo
+
+''' <summary>Certificados (clientes): alta, lectura, cambio y baja, y sus negativas de baja.</summary>
+Public Class PruebaCertificados
+
+    Private Function Cliente(ByVal strClave As String) As String
+        Return Consulta("SELECT CerClientes_Nombre || '|' || CerClientes_ClaveCiudad || '|' || CerClientes_Grupo || '|' || " + _
+            "CerClientes_Sexo || CerClientes_EdoCivil || CerClientes_Tipo || CerClientes_Status || '|' || " + _
+            "TO_CHAR(CerClientes_FecNac, 'YYYY-MM-DD') || '|' || CerClientes_SaldAnt FROM CerClientes WHERE CerClientes_ClaveCer = '" + strClave + "'")
+    End Function
+
+    <Fact>
+    Public Sub AltaLecturaCambioYBaja()
+        Preparar()
+        Dim datNac As Date = Today.AddYears(-30).AddDays(-1)
+        Dim frm = Abrir(Of frmCer_AltaClientes)()
+        frm.txtClaveCer.Text = "2001"
+        Tecla(frm.txtClaveCer, Keys.Enter)
+        frm.ctxtNombre.Text = "Elena Mora"
+        frm.ctxtDomicilio.Text = "Morelos 3"
+        AccionDialogo = Elegir("grdCiudad", "aCcd", "002")
+        frm.cmnConCiu.PerformClick()
+        AccionDialogo = Elegir("grdGrupo", "CerGrupo_ClaveGrupo", "B01", bolDobleClic:=True)
+        frm.cmnConGrupo.PerformClick()
+        Assert.Equal("Guadalajara", frm.lblCiudad.Text)
+        Assert.Equal("Familias", frm.lblGrupo.Text)
+        frm.cmbSexo.SelectedIndex = 1
+        frm.CmbEdoCivil.SelectedIndex = 2
+        frm.dtpFechaNac.Value = datNac
+        frm.dtpFechaAlta.Value = Today.AddDays(-10)
+        Assert.Equal("30", frm.lblEdad.Text)
+        Assert.Equal("10", frm.lblDias.Text)
+        frm.cmbTipo.SelectedIndex = 1
+        frm.chkStatus.Checked = True
+        Boton(frm.tbaPrincipal, 14)
+        Assert.Equal("Elena Mora|002|B01|1211|" + Format(datNac, "yyyy-MM-dd") + "|0.0000", Cliente("2001"))
+
+        AccionDialogo = Elegir("grdCliente", "aCer", "2001", 4)
+        frm.mnuCer.PerformClick()
+        Assert.Equal("Elena Mora", frm.ctxtNombre.Text)
+        Assert.Equal("Estado: Jalisco", "Estado: " + frm.lblEstado.Text)
+        frm.ctxtNombre.Text = "Elena Mora Ruiz"
+        Boton(frm.tbaPrincipal, 14)
+        Assert.StartsWith("Elena Mora Ruiz|002", Cliente("2001"))
+
+        frm.txtClaveCer.Text = "2001"
+        Tecla(frm.txtClaveCer, Keys.Enter)
+        Boton(frm.tbaPrincipal, 18)
+        Assert.Null(Consulta("SELECT CerClientes_Nombre FROM CerClientes WHERE CerClientes_ClaveCer = '2001'"))
+        Assert.Equal(3, CInt(Consulta("SELECT COUNT(*) FROM CerSeguridad WHERE CerSeguridad_Actividad LIKE '%Certificado, 2001%'")))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BajaNegadaConMovimientosOSaldoInicial()
+        Preparar()
+        Ejecutar_Sql("DELETE FROM CerCdx WHERE CerCdx_Cer = '1003'")
+        Dim frm = Abrir(Of frmCer_AltaClientes)()
+        frm.txtClaveCer.Text = "1001"
+        Tecla(frm.txtClaveCer, Keys.Enter)
+        Boton(frm.tbaPrincipal, 18)
+        Boton(frm.tbaPrincipal, 16)
+        frm.txtClaveCer.Text = "1003"
+        Tecla(frm.txtClaveCer, Keys.Enter)
+        Boton(frm.tbaPrincipal, 18)
+        Assert.Contains("Tiene movimientos registrados", colMensajes(0))
+        Assert.Contains("Tiene saldo inicial", colMensajes(1))
+        Assert.Equal(2, CInt(Consulta("SELECT COUNT(*) FROM CerClientes WHERE CerClientes_ClaveCer IN ('1001', '1003')")))
+        frm.Close()
+    End Sub
+
+End Class
