@@ -92,6 +92,8 @@ Public Class frmCer_ImpReportes
 
     Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
         Try
+            'Sin la ventana de estado, que la vista preliminar deja puesta
+            prdReporte.PrintController = New StandardPrintController
             prdReporte.Print()
         Catch ex As Exception
             MessageBox.Show("Error al imprimir: " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -156,7 +158,7 @@ Public Class frmCer_ImpReportes
     Private Sub prdReporte_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles prdReporte.PrintPage
         Dim sngY As Single = e.MarginBounds.Top
         Dim sngX As Single
-        Dim sngAlto As Single = fntTexto.GetHeight(e.Graphics) + 2
+        Dim sngAlto As Single = fntTexto.GetHeight(100) + 2
         Dim sngEscala As Single = 1
         Dim intAncho As Integer
         For Each colEstilo As DataGridColumnStyle In colColumnas
@@ -167,8 +169,8 @@ Public Class frmCer_ImpReportes
 
         e.Graphics.DrawString(strTitulos(modRep), fntTitulo, Brushes.Black, e.MarginBounds.Left, sngY)
         e.Graphics.DrawString(modstrBDCer + "   " + Format(Now, "dd/MM/yyyy HH:mm") + "   Página " + intPagina.ToString, _
-            fntTexto, Brushes.Black, e.MarginBounds.Left, sngY + fntTitulo.GetHeight(e.Graphics))
-        sngY += fntTitulo.GetHeight(e.Graphics) + sngAlto
+            fntTexto, Brushes.Black, e.MarginBounds.Left, sngY + fntTitulo.GetHeight(100))
+        sngY += fntTitulo.GetHeight(100) + sngAlto
         If modRep <= 3 Then
             e.Graphics.DrawString(modMensaje, fntTexto, Brushes.Black, e.MarginBounds.Left, sngY)
             sngY += sngAlto
@@ -181,8 +183,7 @@ Public Class frmCer_ImpReportes
 
         sngX = e.MarginBounds.Left
         For Each colEstilo As DataGridColumnStyle In colColumnas
-            e.Graphics.DrawString(colEstilo.HeaderText.Trim, fntTexto, Brushes.Black, _
-                New RectangleF(sngX, sngY, colEstilo.Width * sngEscala, sngAlto))
+            e.Graphics.DrawString(colEstilo.HeaderText.Trim, fntTexto, Brushes.Black, sngX, sngY)
             sngX += colEstilo.Width * sngEscala
         Next
         sngY += sngAlto
@@ -192,9 +193,13 @@ Public Class frmCer_ImpReportes
             sngX = e.MarginBounds.Left
             For Each colEstilo As DataGridColumnStyle In colColumnas
                 Dim sfoAlineacion As New StringFormat
-                If colEstilo.Alignment = HorizontalAlignment.Right Then sfoAlineacion.Alignment = StringAlignment.Far
+                Dim sngPosicion As Single = sngX
+                If colEstilo.Alignment = HorizontalAlignment.Right Then
+                    sfoAlineacion.Alignment = StringAlignment.Far
+                    sngPosicion = sngX + colEstilo.Width * sngEscala
+                End If
                 e.Graphics.DrawString(Texto_Celda(modDataView(intRenglon)(colEstilo.MappingName), colEstilo), fntTexto, _
-                    Brushes.Black, New RectangleF(sngX, sngY, colEstilo.Width * sngEscala, sngAlto), sfoAlineacion)
+                    Brushes.Black, sngPosicion, sngY, sfoAlineacion)
                 sngX += colEstilo.Width * sngEscala
             Next
             sngY += sngAlto
