@@ -560,7 +560,7 @@ Partial Public Class FrmCer_Detalle
         Me.lblEstado.Size = New System.Drawing.Size(160, 20)
         Me.lblEstado.TabIndex = 130
         Me.lblEstado.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.ToolTip1.SetToolTip(Me.lblEstado, "Ciudad")
+        Me.ToolTip1.SetToolTip(Me.lblEstado, "Estado")
         '
         'ctxtClaveCiudad
         '
@@ -694,7 +694,7 @@ Partial Public Class FrmCer_Detalle
         Me.lblCiudad.Size = New System.Drawing.Size(160, 20)
         Me.lblCiudad.TabIndex = 139
         Me.lblCiudad.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.ToolTip1.SetToolTip(Me.lblCiudad, "Estado")
+        Me.ToolTip1.SetToolTip(Me.lblCiudad, "Ciudad")
         '
         'txtClaveCer
         '

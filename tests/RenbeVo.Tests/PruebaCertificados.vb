@@ -71,4 +71,23 @@ Public Class PruebaCertificados
         frm.Close()
     End Sub
 
+    <Fact>
+    Public Sub Consulta_FiltrosPorSexoEstadoCivilYNombre()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_ConsultaClientes)()
+        Dim davConsulta As DataView = frm.grdCliente.DataSource
+        Assert.Equal(4, davConsulta.Count)
+        frm.cmbSexo.SelectedIndex = 2
+        Assert.Equal(2, davConsulta.Count)
+        frm.cmbEdoCivil.SelectedIndex = 3
+        Assert.Equal("1003|Viudo|Femenino|Guadalajara|Jalisco", String.Join("|", davConsulta(0)("aCer"), davConsulta(0)("Eci"), _
+            davConsulta(0)("aSex"), davConsulta(0)("aCiu"), davConsulta(0)("aEdo")))
+        frm.cmbSexo.SelectedIndex = 0
+        frm.cmbEdoCivil.SelectedIndex = 0
+        frm.txtNombre.Text = "Bru"
+        Assert.Equal("1002", davConsulta(0)("aCer"))
+        Assert.Equal(1, davConsulta.Count)
+        frm.Close()
+    End Sub
+
 End Class
