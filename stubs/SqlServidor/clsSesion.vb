@@ -535,6 +535,15 @@ Public Class clsSesion
         End Select
     End Sub
 
+    ''' <summary>Falso cuando el cliente ya cerró la conexión y su hilo aún no la quita.</summary>
+    Public Function Conectada() As Boolean
+        Try
+            Return Not (cliente.Client.Poll(0, SelectMode.SelectRead) And cliente.Client.Available = 0)
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
     ''' <summary>master..sysprocesses: las sesiones de este servidor en la base dada (@BD).</summary>
     Private Sub Procesos(ByVal colParametros As List(Of NpgsqlParameter))
         Dim strBD As String = ""
@@ -544,7 +553,8 @@ Public Class clsSesion
         Next
         SyncLock objCandado
             For Each sesion As clsSesion In colSesiones
-                If sesion IsNot Me And String.Equals(sesion.BaseDatos, strBD, StringComparison.OrdinalIgnoreCase) Then colFilas.Add(sesion)
+                If sesion IsNot Me And String.Equals(sesion.BaseDatos, strBD, StringComparison.OrdinalIgnoreCase) _
+                    And sesion.Conectada() Then colFilas.Add(sesion)
             Next
         End SyncLock
         Escribir(&H81)

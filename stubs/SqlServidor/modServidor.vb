@@ -123,7 +123,7 @@ Module modServidor
     Public Sub Separar_BD(ByVal strBD As String, ByVal sesion As clsSesion)
         SyncLock objCandado
             For Each sesOtra As clsSesion In colSesiones
-                If sesOtra IsNot sesion And String.Equals(sesOtra.BaseDatos, strBD, StringComparison.OrdinalIgnoreCase) Then
+                If sesOtra IsNot sesion And String.Equals(sesOtra.BaseDatos, strBD, StringComparison.OrdinalIgnoreCase) And sesOtra.Conectada() Then
                     Throw New Exception("Cannot detach the database '" + strBD + "' because it is currently in use.")
                 End If
             Next
