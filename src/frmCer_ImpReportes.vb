@@ -25,6 +25,7 @@ Public Class frmCer_ImpReportes
     Private intPagina As Integer
     Private fntTexto As New Font("Arial", 8)
     Private fntTitulo As New Font("Arial", 12, FontStyle.Bold)
+    Private fntFila As Font
 
     Public Sub New()
         MyBase.New()
@@ -129,7 +130,7 @@ Public Class frmCer_ImpReportes
             intAncho += colEstilo.Width
         Next
         prdReporte.DocumentName = strTitulos(modRep)
-        prdReporte.DefaultPageSettings.Landscape = intAncho > 750
+        prdReporte.DefaultPageSettings.Landscape = intAncho > 600
     End Sub
 
     Private Function Busca_Rejilla(ByVal ctlPadre As Control) As DataGrid
@@ -150,56 +151,65 @@ Public Class frmCer_ImpReportes
         Return objValor.ToString.Trim
     End Function
 
+    ''' <summary>El texto de una celda recortado al ancho de su columna.</summary>
+    Private Sub Dibuja_Celda(ByVal grfHoja As Graphics, ByVal strTexto As String, ByVal sngX As Single, ByVal sngY As Single, _
+        ByVal sngAncho As Single, ByVal bolDerecha As Boolean)
+        Do While strTexto.Length > 0 AndAlso grfHoja.MeasureString(strTexto, fntFila).Width > sngAncho
+            strTexto = strTexto.Substring(0, strTexto.Length - 1)
+        Loop
+        If bolDerecha Then sngX += sngAncho - grfHoja.MeasureString(strTexto, fntFila).Width
+        grfHoja.DrawString(strTexto, fntFila, Brushes.Black, sngX, sngY)
+    End Sub
+
     Private Sub prdReporte_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles prdReporte.BeginPrint
         intRenglon = 0
         intPagina = 0
     End Sub
 
     Private Sub prdReporte_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles prdReporte.PrintPage
-        Dim sngY As Single = e.MarginBounds.Top
+        'Todo en puntos, para que texto y líneas coincidan también en la impresora
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim rctHoja As New RectangleF(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F, _
+            e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        Dim sngY As Single = rctHoja.Top
         Dim sngX As Single
-        Dim sngAlto As Single = fntTexto.GetHeight(100) + 2
-        Dim sngEscala As Single = 1
+        Dim sngAlto As Single = fntTexto.GetHeight(72) + 2
+        Dim sngEscala As Single = 0.75
         Dim intAncho As Integer
         For Each colEstilo As DataGridColumnStyle In colColumnas
             intAncho += colEstilo.Width
         Next
-        If intAncho > e.MarginBounds.Width Then sngEscala = e.MarginBounds.Width / intAncho
+        If intAncho * sngEscala > rctHoja.Width Then sngEscala = rctHoja.Width / intAncho
         intPagina += 1
 
-        e.Graphics.DrawString(strTitulos(modRep), fntTitulo, Brushes.Black, e.MarginBounds.Left, sngY)
+        e.Graphics.DrawString(strTitulos(modRep), fntTitulo, Brushes.Black, rctHoja.Left, sngY)
         e.Graphics.DrawString(modstrBDCer + "   " + Format(Now, "dd/MM/yyyy HH:mm") + "   Página " + intPagina.ToString, _
-            fntTexto, Brushes.Black, e.MarginBounds.Left, sngY + fntTitulo.GetHeight(100))
-        sngY += fntTitulo.GetHeight(100) + sngAlto
+            fntTexto, Brushes.Black, rctHoja.Left, sngY + fntTitulo.GetHeight(72))
+        sngY += fntTitulo.GetHeight(72) + sngAlto
         If modRep <= 3 Then
-            e.Graphics.DrawString(modMensaje, fntTexto, Brushes.Black, e.MarginBounds.Left, sngY)
+            e.Graphics.DrawString(modMensaje, fntTexto, Brushes.Black, rctHoja.Left, sngY)
             sngY += sngAlto
         End If
         If modRep <= 3 Or modRep = 7 Then
-            e.Graphics.DrawString("Del " + modFec1 + " al " + modFec2, fntTexto, Brushes.Black, e.MarginBounds.Left, sngY)
+            e.Graphics.DrawString("Del " + modFec1 + " al " + modFec2, fntTexto, Brushes.Black, rctHoja.Left, sngY)
             sngY += sngAlto
         End If
         sngY += sngAlto / 2
 
-        sngX = e.MarginBounds.Left
+        'Cuando las columnas no caben se reducen con todo y letra
+        If sngEscala < 0.75 Then fntFila = New Font("Arial", Math.Max(5, 8 * sngEscala / 0.75F)) Else fntFila = fntTexto
+        sngX = rctHoja.Left
         For Each colEstilo As DataGridColumnStyle In colColumnas
-            e.Graphics.DrawString(colEstilo.HeaderText.Trim, fntTexto, Brushes.Black, sngX, sngY)
+            Dibuja_Celda(e.Graphics, colEstilo.HeaderText.Trim, sngX, sngY, colEstilo.Width * sngEscala, False)
             sngX += colEstilo.Width * sngEscala
         Next
-        sngY += sngAlto
-        e.Graphics.DrawLine(Pens.Black, e.MarginBounds.Left, sngY, e.MarginBounds.Right, sngY)
+        sngY += sngAlto * 1.5F
 
-        Do While intRenglon < modDataView.Count And sngY + sngAlto <= e.MarginBounds.Bottom
-            sngX = e.MarginBounds.Left
+        Do While intRenglon < modDataView.Count And sngY + sngAlto <= rctHoja.Bottom
+            sngX = rctHoja.Left
             For Each colEstilo As DataGridColumnStyle In colColumnas
-                Dim sfoAlineacion As New StringFormat
-                Dim sngPosicion As Single = sngX
-                If colEstilo.Alignment = HorizontalAlignment.Right Then
-                    sfoAlineacion.Alignment = StringAlignment.Far
-                    sngPosicion = sngX + colEstilo.Width * sngEscala
-                End If
-                e.Graphics.DrawString(Texto_Celda(modDataView(intRenglon)(colEstilo.MappingName), colEstilo), fntTexto, _
-                    Brushes.Black, sngPosicion, sngY, sfoAlineacion)
+                Dibuja_Celda(e.Graphics, Texto_Celda(modDataView(intRenglon)(colEstilo.MappingName), colEstilo), sngX, sngY, _
+                    colEstilo.Width * sngEscala, colEstilo.Alignment = HorizontalAlignment.Right)
                 sngX += colEstilo.Width * sngEscala
             Next
             sngY += sngAlto
