@@ -11,6 +11,7 @@ Public Class PruebaReportes
         For intFila As Integer = 0 To davReporte.Count - 1
             If Not colClaves.Contains(davReporte(intFila)("aCer").ToString.Trim) Then colClaves.Add(davReporte(intFila)("aCer").ToString.Trim)
         Next
+        colClaves.Sort()
         Return String.Join(",", colClaves)
     End Function
 
@@ -22,8 +23,7 @@ Public Class PruebaReportes
         frm.txtClaveCer.Text = "1001"
         Assert.Equal("3|500.00|200.50", frm.lblTotal.Text + "|" + frm.lblDepositos.Text + "|" + frm.lblConsumos.Text)
         Dim davDetalle As DataView = frm.grdCdx.DataSource
-        Assert.Equal("Consumo", davDetalle(1)("aDes").ToString)
-        Assert.Equal("Sierra Centro", davDetalle(1)("aLcc").ToString)
+        Assert.Equal(2, davDetalle.ToTable().Select("aDes = 'Consumo' AND aLcc = 'Sierra Centro'").Length)
         Boton(frm.tbaPrincipal, 2)
         Assert.Equal("", frm.txtClaveCer.Text)
         Assert.Equal("8", frm.lblTotal.Text)
