@@ -36,7 +36,7 @@ Namespace Global.ControlTextBoxDecimal
 
         Protected Overrides Sub OnKeyPress(ByVal e As System.Windows.Forms.KeyPressEventArgs)
             If e.KeyChar = "."c Then
-                If Me.Text.Replace(Me.SelectedText, "").Contains(".") Then e.Handled = True
+                If Me.Text.Remove(Me.SelectionStart, Me.SelectionLength).Contains(".") Then e.Handled = True
             ElseIf Not Char.IsDigit(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then
                 e.Handled = True
             End If

@@ -22,7 +22,7 @@ Public Class PruebaArranque
                                                   strTitulo = frmPrincipal.lblAno.Text
                                                   For Each mnuOpcion As MenuItem In frmPrincipal.mnuPrincipal.MenuItems
                                                       For Each mnuPantalla As MenuItem In mnuOpcion.MenuItems
-                                                          If mnuPantalla IsNot frmPrincipal.mnuCierreAnual Then mnuPantalla.PerformClick()
+                                                          mnuPantalla.PerformClick()
                                                       Next
                                                   Next
                                                   frmPrincipal.Close()
@@ -35,7 +35,7 @@ Public Class PruebaArranque
         Assert.Equal(modstrBDCer + " - Administrador", strTitulo)
         Assert.Equal({"frmCer_AltaClientes", "frmCer_AltaCiudades", "frmCer_AltaEstados", "frmCer_AltaGrupos", _
             "frmCer_AltaLoc", "frmCer_ConsultaDiasReg", "frmCer_Parametros", "FrmCer_Detalle", "frmCer_Resumen", _
-            "frmCer_AnualCon"}, colDialogos.ToArray())
+            "frmCer_AnualCon", "frmCer_CierreAnual"}, colDialogos.ToArray())
         Assert.Empty(colMensajes)
     End Sub
 

@@ -82,6 +82,8 @@ Public Class PruebaCierreAnual
         File.WriteAllText(strArchivo, "")
         Try
             Dim frm = Abrir(Of frmCer_CierreAnual)()
+            Boton(frm.tbaPrincipal, 1)
+            Assert.Equal("frmCer_Informacion", colDialogos(0))
             Boton(frm.tbaPrincipal, 3)
             Assert.Contains("El cierre ya fué realizado", colMensajes.Last())
             Assert.Equal("Proceso abortado.", frm.lblFinProceso.Text)

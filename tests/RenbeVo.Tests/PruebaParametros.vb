@@ -58,4 +58,24 @@ Public Class PruebaParametros
         frm.Close()
     End Sub
 
+    <Fact>
+    Public Sub Parametros_PluSoloDigitosIvaUnSoloPunto()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_Parametros)()
+        Dim Rechaza = Function(ctlCaja As TextBox, chrTecla As Char) As Boolean
+                          Dim kpeTecla As New KeyPressEventArgs(chrTecla)
+                          Invocar(ctlCaja, "OnKeyPress", kpeTecla)
+                          Return kpeTecla.Handled
+                      End Function
+        Assert.False(Rechaza(frm.ctxtCerCon, "7"c))
+        Assert.True(Rechaza(frm.ctxtCerCon, "A"c))
+        Assert.True(Rechaza(frm.ctxtCerCon, "."c))
+        frm.ctxtIva.Text = "16"
+        Assert.False(Rechaza(frm.ctxtIva, "."c))
+        frm.ctxtIva.Text = "16.5"
+        Assert.True(Rechaza(frm.ctxtIva, "."c))
+        Assert.True(Rechaza(frm.ctxtIva, "x"c))
+        frm.Close()
+    End Sub
+
 End Class
