@@ -7,14 +7,14 @@ export MONO_IOMAP=all
 mkdir -p /var/lib/renbevo/SierraBD/Cer /var/lib/renbevo/Imagenes
 cp "$RAIZ"/src/Imagenes/* /var/lib/renbevo/Imagenes/
 pg_ctlcluster 15 main start 2>/dev/null || true
-until pg_isready -q -h 127.0.0.1; do sleep 0.5; done
+for i in $(seq 120); do pg_isready -q -h 127.0.0.1 && break; sleep 0.5; done
 su postgres -c "psql -qtc \"SELECT 1 FROM pg_roles WHERE rolname='renbevo'\"" | grep -q 1 || \
     su postgres -c "psql -qc \"CREATE ROLE renbevo LOGIN SUPERUSER PASSWORD 'renbevo'\""
 if ! pgrep -f SqlServidor.dll >/dev/null; then
     dotnet build -v q -nologo "$RAIZ/stubs/SqlServidor" >/dev/null
     nohup dotnet "$RAIZ"/stubs/SqlServidor/bin/Debug/net10.0/SqlServidor.dll 14330 /var/lib/renbevo/SierraBD/Cer \
         "$RAIZ/sql" "Host=127.0.0.1;Port=5432;Username=renbevo;Password=renbevo" > /tmp/SqlServidor.log 2>&1 &
-    until (echo > /dev/tcp/127.0.0.1/14330) 2>/dev/null; do sleep 0.5; done
+    for i in $(seq 120); do (echo > /dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.5; done
 fi
 if command -v cupsd >/dev/null; then
     pgrep cupsd >/dev/null || cupsd
