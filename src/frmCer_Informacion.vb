@@ -24,7 +24,7 @@ Public Class frmCer_Informacion
         '
         Me.lblInformacion.Location = New System.Drawing.Point(12, 12)
         Me.lblInformacion.Name = "lblInformacion"
-        Me.lblInformacion.Size = New System.Drawing.Size(416, 216)
+        Me.lblInformacion.Size = New System.Drawing.Size(416, 250)
         Me.lblInformacion.Text = "El cierre anual pasa la empresa al año siguiente:" + Chr(13) + Chr(10) + Chr(13) + Chr(10) + _
             "- Separa la base de datos del año actual y copia sus archivos con el nombre del año nuevo." + Chr(13) + Chr(10) + _
             "- Adjunta la copia como la base de datos del año nuevo y la anota en el vector de años." + Chr(13) + Chr(10) + _
@@ -40,7 +40,7 @@ Public Class frmCer_Informacion
         'btnCerrar
         '
         Me.btnCerrar.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.btnCerrar.Location = New System.Drawing.Point(176, 236)
+        Me.btnCerrar.Location = New System.Drawing.Point(176, 270)
         Me.btnCerrar.Name = "btnCerrar"
         Me.btnCerrar.Size = New System.Drawing.Size(88, 24)
         Me.btnCerrar.Text = "Cerrar"
@@ -49,7 +49,7 @@ Public Class frmCer_Informacion
         '
         Me.AcceptButton = Me.btnCerrar
         Me.CancelButton = Me.btnCerrar
-        Me.ClientSize = New System.Drawing.Size(440, 270)
+        Me.ClientSize = New System.Drawing.Size(440, 304)
         Me.Controls.Add(Me.lblInformacion)
         Me.Controls.Add(Me.btnCerrar)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
