@@ -21,6 +21,8 @@ Public Class frmCer_ImpReportes
         "Anual de consumos", "Catálogo de ciudades", "Catálogo de estados", "Catálogo de grupos", _
         "Catálogo de certificados", "Catálogo de localizaciones"}
     Private colColumnas As New List(Of DataGridColumnStyle)
+    'Suma de los anchos de las columnas (pixeles de la rejilla)
+    Private intAncho As Integer
     Private intRenglon As Integer
     Private intPagina As Integer
     Private fntTexto As New Font("Arial", 8)
@@ -107,7 +109,6 @@ Public Class frmCer_ImpReportes
     ''' </summary>
     Private Sub Prepara_Reporte()
         Dim grdOrigen As DataGrid = Nothing
-        Dim intAncho As Integer
         colColumnas.Clear()
         For Each frmAbierta As Form In Application.OpenForms
             If grdOrigen Is Nothing Then grdOrigen = Busca_Rejilla(frmAbierta)
@@ -126,6 +127,7 @@ Public Class frmCer_ImpReportes
                 colColumnas.Add(colEstilo)
             Next
         End If
+        intAncho = 0
         For Each colEstilo As DataGridColumnStyle In colColumnas
             intAncho += colEstilo.Width
         Next
@@ -175,10 +177,6 @@ Public Class frmCer_ImpReportes
         Dim sngX As Single
         Dim sngAlto As Single = fntTexto.GetHeight(72) + 2
         Dim sngEscala As Single = 0.75
-        Dim intAncho As Integer
-        For Each colEstilo As DataGridColumnStyle In colColumnas
-            intAncho += colEstilo.Width
-        Next
         If intAncho * sngEscala > rctHoja.Width Then sngEscala = rctHoja.Width / intAncho
         intPagina += 1
 

@@ -137,7 +137,6 @@ Public Class clsSesion
     End Sub
 
     Private Sub Escribir_Error(ByVal strMensaje As String, ByVal intNumero As Integer)
-        Dim msToken As New MemoryStream
         Dim bytMensaje() As Byte = Encoding.Unicode.GetBytes(strMensaje)
         Dim bytServidor() As Byte = Encoding.Unicode.GetBytes("SqlServidor")
         Escribir(&HAA)
@@ -398,8 +397,6 @@ Public Class clsSesion
             Escribir(&H79)
             Escribir_I32(0)
             Escribir_Done(&HFE, 0, 0, 0)
-        Else
-            'El último DONE no lleva DONE_MORE
         End If
     End Sub
 
@@ -413,8 +410,7 @@ Public Class clsSesion
             Using darPg As NpgsqlDataReader = cmdPg.ExecuteReader()
                 Do
                     If darPg.FieldCount > 0 Then
-                        Escribir_Resultado(darPg, colTokens)
-                        Escribir_Done(bytDone, &H11, &HC1, Renglones)
+                        Escribir_Done(bytDone, &H11, &HC1, Escribir_Resultado(darPg, colTokens))
                     End If
                 Loop While darPg.NextResult()
                 If darPg.RecordsAffected >= 0 Then
@@ -423,8 +419,6 @@ Public Class clsSesion
             End Using
         End Using
     End Sub
-
-    Private Renglones As Long
 
     ''' <summary>Nombre de columna como lo escriben la sentencia o el esquema.</summary>
     Private Function Nombre_Columna(ByVal strNombre As String, ByVal colTokens As List(Of String)) As String
@@ -436,7 +430,8 @@ Public Class clsSesion
         Return strNombre
     End Function
 
-    Private Sub Escribir_Resultado(ByVal darPg As NpgsqlDataReader, ByVal colTokens As List(Of String))
+    ''' <summary>COLMETADATA y ROW de un resultado; regresa cuántos renglones mandó.</summary>
+    Private Function Escribir_Resultado(ByVal darPg As NpgsqlDataReader, ByVal colTokens As List(Of String)) As Long
         Dim intColumnas As Integer = darPg.FieldCount
         Dim colRenglones As New List(Of Object())
         Dim typColumna(intColumnas - 1) As Type
@@ -489,8 +484,8 @@ Public Class clsSesion
                 Escribir_Valor(objValores(i), typColumna(i), intEscala(i))
             Next
         Next
-        Renglones = colRenglones.Count
-    End Sub
+        Return colRenglones.Count
+    End Function
 
     Private Sub Escribir_Valor(ByVal objValor As Object, ByVal typColumna As Type, ByVal intEscala As Integer)
         Dim bolNulo As Boolean = objValor Is Nothing OrElse IsDBNull(objValor)
