@@ -302,6 +302,7 @@ Partial Public Class FrmCer_Detalle
     Private Sub Procesa_grid()
         ' Procesa grid del cuadro de búsqueda
         Ejecuta_Proceso()
+        grdCdx.DataSource = Nothing
         grdCdx.DataSource = davCdx
         If grdCdx.CurrentRowIndex <> -1 AndAlso grdCdx.BindingContext(grdCdx.DataSource).Count > 0 Then
             grdCdx.Select(0)

@@ -314,6 +314,7 @@ Public Class frmCer_AnualCon
   'procedimientos propios
   Private Sub Procesa_grid()
     Ejecuta_Proceso()
+    grdCdx.DataSource = Nothing
     grdCdx.DataSource = davCdx
     ' Row 0 is selected only when the view has a current row. An empty result leaves
     ' CurrentRowIndex at -1.

@@ -440,6 +440,7 @@ Public Class frmCer_ConsultaClientes
         '----------------------------------------------------------------------------------------------------
         'Exhibe datos en grid.
         '----------------------------------------------------------------------------------------------------
+        grdCliente.DataSource = Nothing
         grdCliente.DataSource = davCliente
         ' Selects only when the view has a current row; an empty result leaves nothing selected.
         If grdCliente.CurrentRowIndex <> -1 AndAlso grdCliente.BindingContext(grdCliente.DataSource).Count > 0 Then

@@ -326,6 +326,7 @@ Public Class frmCer_Resumen
     Private Sub Procesa_grid()
 
         Ejecuta_Proceso()
+        grdCdx.DataSource = Nothing
         grdCdx.DataSource = davCdx
         ' After refiltering, this moves to the first row, but only when the grid has a current
         ' row.

@@ -84,6 +84,8 @@ Public Class PruebaCertificados
             davConsulta(0)("aSex"), davConsulta(0)("aCiu"), davConsulta(0)("aEdo")))
         frm.cmbSexo.SelectedIndex = 0
         frm.cmbEdoCivil.SelectedIndex = 0
+        frm.txtNombre.Text = "Zz"
+        Assert.Equal(0, davConsulta.Count)
         frm.txtNombre.Text = "Bru"
         Assert.Equal("1002", davConsulta(0)("aCer"))
         Assert.Equal(1, davConsulta.Count)

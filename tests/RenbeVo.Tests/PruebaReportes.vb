@@ -20,6 +20,8 @@ Public Class PruebaReportes
         Preparar()
         Dim frm = Abrir(Of FrmCer_Detalle)()
         Assert.Equal("8|1,800.00|750.50", frm.lblTotal.Text + "|" + frm.lblDepositos.Text + "|" + frm.lblConsumos.Text)
+        frm.txtClaveCer.Text = "1"
+        Assert.Equal("0", frm.lblTotal.Text)
         frm.txtClaveCer.Text = "1001"
         Assert.Equal("3|500.00|200.50", frm.lblTotal.Text + "|" + frm.lblDepositos.Text + "|" + frm.lblConsumos.Text)
         Dim davDetalle As DataView = frm.grdCdx.DataSource
@@ -47,6 +49,8 @@ Public Class PruebaReportes
         Dim frm = Abrir(Of frmCer_Resumen)()
         Assert.Equal("4|150.00|1,800.00|750.50|1,199.50|8", frm.lblTotal.Text + "|" + frm.lblAnterior.Text + "|" + _
             frm.lblDepositos.Text + "|" + frm.lblConsumos.Text + "|" + frm.lblSaldo.Text + "|" + frm.lblVisitas.Text)
+        frm.txtClaveCer.Text = "1"
+        Assert.Equal("0", frm.lblTotal.Text)
         frm.txtClaveCer.Text = "1001"
         Dim davResumen As DataView = frm.grdCdx.DataSource
         Assert.Equal("100.0000|500.0000|200.5000|399.5000|3", String.Join("|", davResumen(0)("aAnt"), davResumen(0)("aImp"), _
@@ -77,6 +81,9 @@ Public Class PruebaReportes
         Preparar()
         Dim frm = Abrir(Of frmCer_AnualCon)()
         Assert.Equal("4|121|200|80|250|100", String.Join("|", frm.lblTotal.Text, frm.lbl01.Text, frm.lbl02.Text, frm.lbl03.Text, frm.lbl06.Text, frm.lbl12.Text))
+        frm.txtClaveCer.Text = "9"
+        Assert.Equal("0", frm.lblTotal.Text)
+        frm.txtClaveCer.Text = ""
         frm.ctxtClaveGrupo.Text = "A01"
         Assert.Equal("1001,1003", Claves(frm.grdCdx))
         Assert.Equal("2|121|0|80|250|100", String.Join("|", frm.lblTotal.Text, frm.lbl01.Text, frm.lbl02.Text, frm.lbl03.Text, frm.lbl06.Text, frm.lbl12.Text))
