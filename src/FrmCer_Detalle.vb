@@ -138,12 +138,12 @@ Partial Public Class FrmCer_Detalle
                     modDataView = davCdx
                     frmImpReporte.ShowDialog()
                     ' The security entry is written only after the report dialog closes. Any
-                    ' exception in printing or logging is swallowed.
+                    ' exception in printing or logging is shown.
                     strTipo = "R"
                     strActividad = "Reporte: Detalle, " & modMensaje
                     Registra_seguridad()
                 Catch ex As Exception
-                    ' *** NADA
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
         End Select
 
@@ -502,7 +502,7 @@ Partial Public Class FrmCer_Detalle
         Catch ex As Exception
             ' *** NADA
         Finally
-            cmdCer.Dispose()
+            If Not cmdCer Is Nothing Then cmdCer.Dispose()
             cnnBDCerFec.Close()
             cnnBDCerFec.Dispose()
         End Try
@@ -718,10 +718,10 @@ Partial Public Class FrmCer_Detalle
         strFilRangoFechas = "(aFea >= " & PreparaStr(dtpFecha1.Value.ToShortDateString) & " AND aFea <= " & PreparaStr(dtpFecha2.Value.ToShortDateString) & ")"
         ' In a DataView expression a trailing * makes LIKE a prefix match, e.g. group "A1" gives
         ' "(aGpo LIKE 'A1*')".
-        strFilGrupo = "(aGpo LIKE " & PreparaStr(ctxtClaveGrupo.Text & "*") & ")"
-        strFilCiudad = "(aCci LIKE " & PreparaStr(ctxtClaveCiudad.Text & "*") & ")"
-        strFilEstado = "(aCed LIKE " & PreparaStr(ctxtClaveEstado.Text & "*") & ")"
-        strFilNom = "(aNom LIKE " & PreparaStr(txtNombre.Text & "*") & ")"
+        strFilGrupo = "(aGpo LIKE " & PreparaStr(Texto_Like(ctxtClaveGrupo.Text) & "*") & ")"
+        strFilCiudad = "(aCci LIKE " & PreparaStr(Texto_Like(ctxtClaveCiudad.Text) & "*") & ")"
+        strFilEstado = "(aCed LIKE " & PreparaStr(Texto_Like(ctxtClaveEstado.Text) & "*") & ")"
+        strFilNom = "(aNom LIKE " & PreparaStr(Texto_Like(txtNombre.Text) & "*") & ")"
 
     End Sub
 
@@ -755,7 +755,7 @@ Partial Public Class FrmCer_Detalle
         Finally
             cmdGrupos.Dispose()
             dapGrupos.Dispose()
-            darGrupos.Close()
+            If Not darGrupos Is Nothing Then darGrupos.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -787,7 +787,7 @@ Partial Public Class FrmCer_Detalle
         Finally
             cmdCiudades.Dispose()
             dapCiudades.Dispose()
-            darCiudades.Close()
+            If Not darCiudades Is Nothing Then darCiudades.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -819,7 +819,7 @@ Partial Public Class FrmCer_Detalle
         Finally
             cmdEstados.Dispose()
             dapEstados.Dispose()
-            darEstados.Close()
+            If Not darEstados Is Nothing Then darEstados.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -851,7 +851,7 @@ Partial Public Class FrmCer_Detalle
         Finally
             cmdClientes.Dispose()
             dapClientes.Dispose()
-            darClientes.Close()
+            If Not darClientes Is Nothing Then darClientes.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try

@@ -115,17 +115,20 @@ Partial Public Class frmCer_AltaCiudades
                 Try
                     Proceso_consultarCiudades()
                 Catch exp As Exception
+                    MessageBox.Show(exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case 10
                 ' si hizo la modificación entonces hay que grabar
                 Try
                     Proceso_grabar()
                 Catch exp As Exception
+                    MessageBox.Show(exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case 12
                 Try
                     Proceso_cancelar()
                 Catch exp As Exception
+                    MessageBox.Show(exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             ' The delete is refused when any CerClientes row carries this city key. Proceso_borrar
             ' does no such check itself, so this test must stay in front of it.
@@ -142,6 +145,7 @@ Partial Public Class frmCer_AltaCiudades
                     Try
                         Proceso_borrar()
                     Catch exp As Exception
+                        MessageBox.Show(exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
         End Select
@@ -180,7 +184,8 @@ Partial Public Class frmCer_AltaCiudades
     Private Sub txtClaveCiudad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtClaveCiudad.KeyDown
         If e.KeyCode = Keys.Down Or e.KeyCode = Keys.Enter Then
             Call Proceso_claveCiudad()
-            Me.txtClaveCiudad.Enabled = False
+            ' An empty key fails validation, so the box stays open for it.
+            Me.txtClaveCiudad.Enabled = (Me.txtClaveCiudad.Text = "")
             Me.cstrCiudad.Focus()
         End If
     End Sub
@@ -254,8 +259,8 @@ Partial Public Class frmCer_AltaCiudades
 #Region "procedimiento de grabar"
 
     ''' <summary>
-    ''' When validation fails, the entries stay on screen for correction. After every attempted
-    ''' save, even a failed one, the form is cleared and the key box is enabled again.
+    ''' When validation or the save fails, the entries stay on screen for correction. After a
+    ''' save the form is cleared and the key box is enabled again.
     ''' </summary>
     Private Sub Proceso_grabar()
 
@@ -286,6 +291,7 @@ Partial Public Class frmCer_AltaCiudades
                     Beep()
                 Catch exp As Exception
                     MessageBox.Show(exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 Finally
                     dapCiudades.Dispose()
                 End Try
@@ -309,6 +315,7 @@ Partial Public Class frmCer_AltaCiudades
                     Beep()
                 Catch exp As Exception
                     MessageBox.Show(exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 Finally
                     dapCiudades.Dispose()
                 End Try
@@ -492,7 +499,7 @@ Partial Public Class frmCer_AltaCiudades
         Finally
             cmdCiudades.Dispose()
             dapCiudades.Dispose()
-            darCiudades.Close()
+            If Not darCiudades Is Nothing Then darCiudades.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -533,7 +540,7 @@ Partial Public Class frmCer_AltaCiudades
         Finally
             cmdCiudades.Dispose()
             dapCiudades.Dispose()
-            darCiudades.Close()
+            If Not darCiudades Is Nothing Then darCiudades.Close()
             cnnBDCerEstado.Close()
             cnnBDCerEstado.Dispose()
         End Try
@@ -551,7 +558,7 @@ Partial Public Class frmCer_AltaCiudades
             cmdDatos = New SqlCommand(strDatos, cnnBDCer)
             cmdDatos.ExecuteNonQuery()
         Catch exp As Exception
-            MessageBox.Show(exp.Message.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         Finally
             cmdDatos.Dispose()
             cnnBDCer.Close()
@@ -732,10 +739,12 @@ Partial Public Class frmCer_AltaCiudades
 
         Catch exp As Exception
             MessageBox.Show(exp.Message.ToString)
+            ' The check did not run, so the delete is refused.
+            bolExiste = True
         Finally
             cmdTrans.Dispose()
             dapTrans.Dispose()
-            darTrans.Close()
+            If Not darTrans Is Nothing Then darTrans.Close()
             cnnBDCerTrans.Close()
             cnnBDCerTrans.Dispose()
         End Try

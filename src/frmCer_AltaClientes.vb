@@ -148,6 +148,7 @@ Public Class frmCer_AltaClientes
                 Try
                     Proceso_consultarClientes()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
                 End Try
@@ -158,6 +159,7 @@ Public Class frmCer_AltaClientes
                 Try
                     Proceso_consultarCiudades()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
 
@@ -167,6 +169,7 @@ Public Class frmCer_AltaClientes
                     frmAltaCiudad.ShowDialog()
                     ctxtClaveCiudad.Focus()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
                 'grabar
@@ -174,6 +177,7 @@ Public Class frmCer_AltaClientes
                 Try
                     Proceso_grabar()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
 
@@ -182,6 +186,7 @@ Public Class frmCer_AltaClientes
                 Try
                     Proceso_cancelar()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
 
@@ -199,6 +204,7 @@ Public Class frmCer_AltaClientes
                     Try
                         Proceso_borrar()
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                     End Try
                 End If
@@ -248,7 +254,8 @@ Public Class frmCer_AltaClientes
         If e.KeyCode = Keys.Down Or e.KeyCode = Keys.Enter Then
             'cliente
             Proceso_claveCliente()
-            txtClaveCer.Enabled = False
+            ' An empty key fails validation, so the key box stays open for it.
+            txtClaveCer.Enabled = (txtClaveCer.Text = "")
             cmbTipo.Enabled = False
 
         End If
@@ -389,8 +396,8 @@ Public Class frmCer_AltaClientes
                 dapClientes.UpdateCommand = New SqlCommand(strClientes, cnnBDCer)
 
                 strDatos = strClientes
-                ' Actualiza_datos shows its own error message and does not rethrow, so execution
-                ' continues to the audit entry below in either case.
+                ' Actualiza_datos passes its error on, so a failed update skips the audit entry
+                ' below and keeps the entries on screen.
                 Actualiza_datos()
 
                 modClaveCer = txtClaveCer.Text
@@ -420,6 +427,7 @@ Public Class frmCer_AltaClientes
             End If
         Catch ex As Exception
             MessageBox.Show("Error al grabar cliente: " & Err.Number & " " & Err.Description, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         Finally
             dapClientes.Dispose()
         End Try
@@ -599,7 +607,7 @@ Public Class frmCer_AltaClientes
                     Try
                         chkStatus.CheckState = darClientes.GetString(15)
                     Catch ex As Exception
-                        cmbTipo.Text = ""
+                        chkStatus.CheckState = CheckState.Unchecked
                     End Try
 
                     Try
@@ -617,7 +625,7 @@ Public Class frmCer_AltaClientes
         Finally
             cmdClientes.Dispose()
             dapClientes.Dispose()
-            darClientes.Close()
+            If Not darClientes Is Nothing Then darClientes.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -634,7 +642,7 @@ Public Class frmCer_AltaClientes
             cmdDatos = New SqlCommand(strDatos, cnnBDCer)
             cmdDatos.ExecuteNonQuery()
         Catch ex As Exception
-            MessageBox.Show("Error al actualizar datos:" & Err.Number & " " & Err.Description, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         Finally
             cmdDatos.Dispose()
             cnnBDCer.Close()
@@ -748,7 +756,7 @@ Public Class frmCer_AltaClientes
         Finally
             cmdCiudades.Dispose()
             dapCiudades.Dispose()
-            darCiudades.Close()
+            If Not darCiudades Is Nothing Then darCiudades.Close()
             cnnBDCerCiudades.Close()
             cnnBDCerCiudades.Dispose()
         End Try
@@ -782,7 +790,7 @@ Public Class frmCer_AltaClientes
         Finally
             cmdEstados.Dispose()
             dapEstados.Dispose()
-            darEstados.Close()
+            If Not darEstados Is Nothing Then darEstados.Close()
             cnnBDCerEstados.Close()
             cnnBDCerEstados.Dispose()
         End Try
@@ -810,10 +818,12 @@ Public Class frmCer_AltaClientes
 
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString)
+            ' The check did not run, so the delete is refused.
+            bolExiste = True
         Finally
             cmdCardex.Dispose()
             dapCardex.Dispose()
-            darCardex.Close()
+            If Not darCardex Is Nothing Then darCardex.Close()
             cnnBDCerCardex.Close()
             cnnBDCerCardex.Dispose()
         End Try
@@ -1023,6 +1033,7 @@ Public Class frmCer_AltaClientes
 
         Try
             bolExisteGpo = False
+            lblGrupo.Text = ""
 
             cnnBDCerGrupos.ConnectionString = modstrcnnBDCer
             cnnBDCerGrupos.Open()
@@ -1046,7 +1057,7 @@ Public Class frmCer_AltaClientes
         Finally
             cmdGrupos.Dispose()
             dapGrupos.Dispose()
-            darGrupos.Close()
+            If Not darGrupos Is Nothing Then darGrupos.Close()
             cnnBDCerGrupos.Close()
             cnnBDCerGrupos.Dispose()
         End Try
@@ -1090,8 +1101,8 @@ Public Class frmCer_AltaClientes
     End Sub
 
     ''' <summary>
-    ''' bolExiste is reset before the Try, so if the query fails it stays False and the delete path
-    ''' goes on to the other checks.
+    ''' bolExiste is reset before the Try. If the query fails it is set True, so the delete is
+    ''' refused.
     ''' </summary>
     Private Sub Leer_Trans()
         bolExiste = False
@@ -1112,10 +1123,12 @@ Public Class frmCer_AltaClientes
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString)
+            ' The check did not run, so the delete is refused.
+            bolExiste = True
         Finally
             cmdTrans.Dispose()
             dapTrans.Dispose()
-            darTrans.Close()
+            If Not darTrans Is Nothing Then darTrans.Close()
             cnnBDCerTrans.Close()
             cnnBDCerTrans.Dispose()
         End Try

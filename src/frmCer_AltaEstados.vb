@@ -77,16 +77,19 @@ Public Class frmCer_AltaEstados
                 Try
                     Proceso_consultarEstados()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case 10   'Grabar
                 Try
                     Proceso_grabar()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case 12   'Cancelar
                 Try
                     Proceso_cancelar()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case 14   'Borrar
                 '----------- Valido que no existan datos relacionados en la tabla de ciudades para CerEstado
@@ -103,6 +106,7 @@ Public Class frmCer_AltaEstados
                     Try
                         Proceso_borrar()
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
                 '--------
@@ -129,7 +133,8 @@ Public Class frmCer_AltaEstados
 
         If e.KeyCode = Keys.Down Or e.KeyCode = Keys.Enter Then
             Proceso_claveEstado()
-            txtClaveEstado.Enabled = FALSE
+            ' An empty key fails validation, so the box stays open for it.
+            txtClaveEstado.Enabled = (txtClaveEstado.Text = "")
         End If
 
     End Sub
@@ -207,6 +212,7 @@ Public Class frmCer_AltaEstados
             Catch oExcept As System.Exception
 
                 MessageBox.Show(oExcept.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
 
             Finally
                 dapEstados.Dispose()
@@ -237,6 +243,7 @@ Public Class frmCer_AltaEstados
             Catch oExcept As System.Exception
 
                 MessageBox.Show(oExcept.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
 
             Finally
                 dapEstados.Dispose()
@@ -349,7 +356,7 @@ Public Class frmCer_AltaEstados
         Finally
             cmdEstados.Dispose()
             dapEstados.Dispose()
-            darEstados.Close()
+            If Not darEstados Is Nothing Then darEstados.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -369,7 +376,7 @@ Public Class frmCer_AltaEstados
             cmdDatos.Parameters.AddWithValue("@Estado", PreparaStr(cstrEstado.Text))
             cmdDatos.ExecuteNonQuery()
         Catch oExcept As System.Exception
-            MessageBox.Show(oExcept.Message.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         Finally
             cmdDatos.Dispose()
             cnnBDCer.Close()
@@ -413,9 +420,8 @@ Public Class frmCer_AltaEstados
     End Function
 
     Private Function ValidaCampos() As Boolean
-        ' Only an exactly empty name fails. A name made only of spaces passes here and reaches the
-        ' database as DBNull through PreparaStr.
-        If cstrEstado.Text = "" Then
+        ' A name made only of spaces fails too, since PreparaStr would store it as DBNull.
+        If Trim(cstrEstado.Text) = "" Then
             Beep()
             ErrorProv.SetError(cstrEstado, MsgErr(0))
             ValidaCampos = FALSE
@@ -504,10 +510,12 @@ Public Class frmCer_AltaEstados
 
         Catch oExcept As System.Exception
             MessageBox.Show(oExcept.Message.ToString)
+            ' The check did not run, so the delete is refused.
+            bolExiste = True
         Finally
             cmdTrans.Dispose()
             dapTrans.Dispose()
-            darTrans.Close()
+            If Not darTrans Is Nothing Then darTrans.Close()
             cnnBDCerTrans.Close()
             cnnBDCerTrans.Dispose()
 

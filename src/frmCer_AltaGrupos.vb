@@ -68,16 +68,19 @@ Partial Public Class frmCer_AltaGrupos
                 Try
                     Call Proceso_consultarGrupos()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case 10
                 Try
                     Call Proceso_grabar()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case 12
                 Try
                     Call Proceso_cancelar()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case 14
                 ' Este proceso es para eliminar el registro, solo que antes busca en la tabla de clientes
@@ -94,6 +97,7 @@ Partial Public Class frmCer_AltaGrupos
                     Try
                         Call Proceso_borrar()
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
         End Select
@@ -115,7 +119,8 @@ Partial Public Class frmCer_AltaGrupos
         ' Down or Return triggers the lookup for keys shorter than 3 characters.
         If e.KeyCode = Keys.Down Or e.KeyCode = Keys.Return Then
             Call Proceso_claveGrupo()
-            txtClaveGrupo.Enabled = False
+            ' An empty key fails validation, so the box stays open for it.
+            txtClaveGrupo.Enabled = (txtClaveGrupo.Text = "")
         End If
     End Sub
     Private Sub cstrNombreGrupo_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cstrGrupo.KeyUp
@@ -174,6 +179,7 @@ Partial Public Class frmCer_AltaGrupos
                 Beep()
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             Finally
                 dapGrupos.Dispose()
             End Try
@@ -196,12 +202,13 @@ Partial Public Class frmCer_AltaGrupos
                 Beep()
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             Finally
                 dapGrupos.Dispose()
             End Try
         End If
 
-        ' The form is reset and the key unlocked whether or not the save succeeded.
+        ' After a save the form is reset and the key unlocked. A failed save keeps the entries.
         Call Inicializar_camposTxt()
         Call ActivarInactivar_controles(False)
         txtClaveGrupo.Enabled = True
@@ -282,7 +289,7 @@ Partial Public Class frmCer_AltaGrupos
         Finally
             cmdGrupos.Dispose()
             dapGrupos.Dispose()
-            darGrupos.Close()
+            If Not darGrupos Is Nothing Then darGrupos.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -302,7 +309,7 @@ Partial Public Class frmCer_AltaGrupos
             cmdDatos.ExecuteNonQuery()
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         Finally
             cmdDatos.Dispose()
             cnnBDCer.Close()
@@ -421,10 +428,12 @@ Partial Public Class frmCer_AltaGrupos
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString)
+            ' The check did not run, so the delete is refused.
+            bolExiste = True
         Finally
             cmdTrans.Dispose()
             dapTrans.Dispose()
-            darTrans.Close()
+            If Not darTrans Is Nothing Then darTrans.Close()
             cnnBDCerTrans.Close()
             cnnBDCerTrans.Dispose()
         End Try

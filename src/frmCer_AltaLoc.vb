@@ -94,6 +94,7 @@ Public Class frmCer_AltaLoc
                     Proceso_consultarLocs()
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
                 End Try
@@ -105,6 +106,7 @@ Public Class frmCer_AltaLoc
                     Proceso_grabar()
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
                 End Try
@@ -116,6 +118,7 @@ Public Class frmCer_AltaLoc
                     Proceso_cancelar()
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
                 End Try
@@ -149,6 +152,7 @@ Sigue1:
                         Proceso_borrar()
 
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
 
                     End Try
@@ -169,7 +173,7 @@ Sigue1:
         ' si selecciona (local), verifica q no exista más de uno:
 
         If chkSta.Checked = True Then
-            ' Any row with CerLoc_Sta "1" counts, including the row being edited. This keeps at
+            ' Any other row with CerLoc_Sta "1" counts, not the row being edited. This keeps at
             ' most one local location.
             If Valida_chkSta() Then
                 MessageBox.Show("Ya existe otra localización (local)", "Status", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -311,6 +315,7 @@ Sigue1:
             Catch ex As Exception
 
                 MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
 
             Finally
 
@@ -353,6 +358,7 @@ Sigue1:
             Catch ex As Exception
 
                 MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
 
             Finally
 
@@ -439,8 +445,8 @@ Sigue1:
 
         ActivarInactivar_controles(True)
 
-        ' Pads a numeric key to three digits, so 7 becomes 007. CInt throws on a key that is not
-        ' numeric. Rewriting the text raises txtClave_TextChanged, which at three characters runs
+        ' Pads a numeric key to three digits, so 7 becomes 007. Valida_ClaveLoc has refused a key
+        ' that is not numeric. Rewriting the text raises txtClave_TextChanged, which at three characters runs
         ' this lookup again.
         txtClave.Text = Format(CInt(txtClave.Text), "000")
 
@@ -502,7 +508,7 @@ Sigue1:
             cmdLoc.Dispose()
             dapLoc.Dispose()
 
-            darLoc.Close()
+            If Not darLoc Is Nothing Then darLoc.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
 
@@ -523,12 +529,12 @@ Sigue1:
 
         Catch ex As Exception
 
-            MessageBox.Show(ex.Message.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
 
         Finally
 
-            ' Clears the queue even when the command fails. Errors are shown here and not
-            ' rethrown, so the callers go on to write the security log.
+            ' Clears the queue even when the command fails. Errors go back to the caller, which
+            ' shows them and writes no security log.
             lstParametros.Clear()
             cmdDatos.Dispose()
             cnnBDCer.Close()
@@ -619,7 +625,7 @@ Sigue1:
             cnnBDCer.Open()
 
             strLoc = "SELECT * FROM CerLoc WHERE CerLoc_Sta = " _
-                    & PreparaStr("1")
+                    & PreparaStr("1") & " AND CerLoc_Clave <> COALESCE(" & PreparaStr(txtClave.Text) & ", '')"
 
             cmdLoc = New SqlCommand(strLoc, cnnBDCer)
             Agrega_parametros(cmdLoc)
@@ -647,7 +653,7 @@ Sigue1:
 
             cmdLoc.Dispose()
             dapLoc.Dispose()
-            darLoc.Close()
+            If Not darLoc Is Nothing Then darLoc.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -662,6 +668,12 @@ Sigue1:
 
             ErrorProv.SetError(txtClave, MsgErr(0))
 
+            Return False
+
+        ElseIf Not IsNumeric(txtClave.Text) Then
+
+            Beep()
+            ErrorProv.SetError(txtClave, MsgErr(2))
             Return False
 
         Else

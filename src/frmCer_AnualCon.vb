@@ -164,11 +164,12 @@ Public Class frmCer_AnualCon
                     modDataView = davCdx
                     Me.frmImpReporte.ShowDialog()
                     ' The security log entry is written only after the dialog returns. Any
-                    ' exception in this block is swallowed, and then nothing is logged.
+                    ' exception in this block is shown, and then nothing is logged.
                     strTipo = "R"
                     strActividad = "Reporte: Anual Consumos, " & modMensaje
                     Registra_seguridad()
                 Catch exc As Exception
+                    MessageBox.Show(exc.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
                 Exit Select
         End Select
@@ -508,7 +509,7 @@ Public Class frmCer_AnualCon
     Catch exc As Exception
 
     Finally
-      cmdCer.Dispose()
+      If Not cmdCer Is Nothing Then cmdCer.Dispose()
       cnnBDCerFec.Close()
       cnnBDCerFec.Dispose()
     End Try
@@ -797,10 +798,10 @@ Public Class frmCer_AnualCon
 
     ' In a RowFilter expression, * is a wildcard, so these filters are prefix matches. A group key
     ' of "AB" becomes (aGpo LIKE 'AB*') and matches every key starting with AB.
-    strFilGrupo = "(aGpo LIKE " + PreparaStr(ctxtClaveGrupo.Text + "*") + ")"
-    strFilCiudad = "(aCci LIKE " + PreparaStr(ctxtClaveCiudad.Text + "*") + ")"
-    strFilEstado = "(aCed LIKE " + PreparaStr(ctxtClaveEstado.Text + "*") + ")"
-    strFilNom = "(aNom LIKE " + PreparaStr(txtNombre.Text + "*") + ")"
+    strFilGrupo = "(aGpo LIKE " + PreparaStr(Texto_Like(ctxtClaveGrupo.Text) + "*") + ")"
+    strFilCiudad = "(aCci LIKE " + PreparaStr(Texto_Like(ctxtClaveCiudad.Text) + "*") + ")"
+    strFilEstado = "(aCed LIKE " + PreparaStr(Texto_Like(ctxtClaveEstado.Text) + "*") + ")"
+    strFilNom = "(aNom LIKE " + PreparaStr(Texto_Like(txtNombre.Text) + "*") + ")"
 
 
   End Sub
@@ -835,7 +836,7 @@ Public Class frmCer_AnualCon
     Finally
       cmdGrupos.Dispose()
       dapGrupos.Dispose()
-      darGrupos.Close()
+      If Not darGrupos Is Nothing Then darGrupos.Close()
       cnnBDCer.Close()
       cnnBDCer.Dispose()
     End Try
@@ -867,7 +868,7 @@ Public Class frmCer_AnualCon
     Finally
       cmdCiudades.Dispose()
       dapCiudades.Dispose()
-      darCiudades.Close()
+      If Not darCiudades Is Nothing Then darCiudades.Close()
       cnnBDCer.Close()
       cnnBDCer.Dispose()
     End Try
@@ -898,7 +899,7 @@ Public Class frmCer_AnualCon
     Finally
       cmdEstados.Dispose()
       dapEstados.Dispose()
-      darEstados.Close()
+      If Not darEstados Is Nothing Then darEstados.Close()
       cnnBDCer.Close()
       cnnBDCer.Dispose()
     End Try
@@ -929,7 +930,7 @@ Public Class frmCer_AnualCon
     Finally
       cmdClientes.Dispose()
       dapClientes.Dispose()
-      darClientes.Close()
+      If Not darClientes Is Nothing Then darClientes.Close()
       cnnBDCer.Close()
       cnnBDCer.Dispose()
     End Try

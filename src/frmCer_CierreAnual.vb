@@ -192,7 +192,7 @@ Public Class frmCer_CierreAnual
         Finally
             cmdCli.Dispose()
             dapCli.Dispose()
-            darCli.Close()
+            If Not darCli Is Nothing Then darCli.Close()
             cnnBDCerCli.Close()
             cnnBDCerCli.Dispose()
 
@@ -247,7 +247,7 @@ Public Class frmCer_CierreAnual
     ''' <summary>
     ''' Steps: check the new file is absent, check users again, log, detach, copy files, attach the
     ''' new database, update the years vector, clear data and the security table, shrink. A failed
-    ''' user check, detach or copy stops the run.
+    ''' user check, detach, copy, attach or years vector update stops the run.
     ''' </summary>
     Private Sub Proceso_CierreAnual()
 
@@ -348,7 +348,11 @@ Public Class frmCer_CierreAnual
 
         Call Adjuntar_BD()
 
-        ' Attach errors only show a message. The flag is not changed and the process goes on.
+        ' An attach error clears the flag and stops the run before anything is changed in it.
+        If bolCierreAnual = False Then
+            Exit Sub
+        End If
+
         pbar1.PerformStep()
 
         'Cambia el Vector de Años, pues ya fué agregado en BD de Seguridad
@@ -360,6 +364,11 @@ Public Class frmCer_CierreAnual
         'Actualiza el Vector de Años en tabla de la Base de Seguridad, seguridad.SegAnos
 
         Call Grabar_VectorAnos()
+
+        ' Without the new vector the next start would not open the new year, so the run stops.
+        If bolCierreAnual = False Then
+            Exit Sub
+        End If
 
         'Ya se abre conexión con la nueva Base de Datos
 
@@ -393,8 +402,9 @@ Public Class frmCer_CierreAnual
         lblFinProceso.Text = "Fin de proceso..."
         MessageBox.Show("Listo para trabajar con el año " + modAno + Chr(13) + "Se cerrará la aplicación...", "Fin de proceso...", _
                 MessageBoxButtons.OK, MessageBoxIcon.Information)
-        ' Forced to True at the end, so once the copy succeeded the form reports success and
-        ' closes even if a later statement failed. Those failures only show a message.
+        ' Forced to True at the end, so once the new database is attached and named in the years
+        ' vector the form reports success and closes even if a later statement failed. Those
+        ' failures only show a message.
         bolCierreAnual = True
 
     End Sub
@@ -524,6 +534,7 @@ Public Class frmCer_CierreAnual
             MessageBox.Show("Error al adjuntar la Base de Datos: " + _
                 Chr(13) + ex.Message.ToString, strSistema, MessageBoxButtons.OK, _
                 MessageBoxIcon.Error)
+            bolCierreAnual = False
         Finally
             cmdDatos.Dispose()
         End Try
@@ -601,7 +612,8 @@ Public Class frmCer_CierreAnual
 
             ' From here on modstrBDCer, modAno and modstrcnnBDCer name the new year, so every
             ' later step reads and clears the new database, not the old one. If either copy fails
-            ' these keep the old year, the run stops, and the old database is left detached.
+            ' these keep the old year, the run stops, a partial copy is removed and the old
+            ' database is attached again.
             modstrBDCer = strBDNva
             modAno = strNuevoAno
             modstrcnnBDCer = "Data Source=" + modSvrSql + ";User ID=sa;Password=" + modPswSql + ";Initial Catalog=" + modstrBDCer + ";POOLING=FALSE"
@@ -610,6 +622,9 @@ Public Class frmCer_CierreAnual
             MessageBox.Show(err.Message.ToString, "Error", _
                 MessageBoxButtons.OK, MessageBoxIcon.Error)
             bolCierreAnual = False
+            If Dir(strPathBDNueva) <> "" Then Kill(strPathBDNueva)
+            ' strConecBD still names the old database.
+            Call Adjuntar_BD()
         End Try
 
     End Sub
@@ -701,7 +716,7 @@ Public Class frmCer_CierreAnual
         Finally
             cmdLoc.Dispose()
             dapLoc.Dispose()
-            darLoc.Close()
+            If Not darLoc Is Nothing Then darLoc.Close()
             cnnBDCerLoc.Close()
             cnnBDCerLoc.Dispose()
         End Try
@@ -746,7 +761,7 @@ Public Class frmCer_CierreAnual
         Finally
             cmdCli.Dispose()
             dapCli.Dispose()
-            darCli.Close()
+            If Not darCli Is Nothing Then darCli.Close()
             cnnBDCerCli.Close()
             cnnBDCerCli.Dispose()
 
@@ -798,7 +813,7 @@ Public Class frmCer_CierreAnual
             MessageBox.Show(ExecCli2.Message.ToString)
         Finally
             dapCli2.Dispose()
-            darCli2.Close()
+            If Not darCli2 Is Nothing Then darCli2.Close()
         End Try
 
         'Modifica el saldo inicial

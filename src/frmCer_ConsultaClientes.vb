@@ -764,25 +764,25 @@ Public Class frmCer_ConsultaClientes
         '----------------------------------------------------------------------------------------------------
         'Grupo de suscripción.
         '----------------------------------------------------------------------------------------------------
-        strFilGrupo = "(aCgp LIKE " & PreparaStr(ctxtClaveGrupo.Text & "*") & ")"
+        strFilGrupo = "(aCgp LIKE " & PreparaStr(Texto_Like(ctxtClaveGrupo.Text) & "*") & ")"
 
 
         '----------------------------------------------------------------------------------------------------
         'Ciudad.
         '----------------------------------------------------------------------------------------------------
-        strFilCiudad = "(aCcd LIKE " & PreparaStr(ctxtClaveCiudad.Text & "*") & ")"
+        strFilCiudad = "(aCcd LIKE " & PreparaStr(Texto_Like(ctxtClaveCiudad.Text) & "*") & ")"
 
 
         '----------------------------------------------------------------------------------------------------
         'Estado.
         '----------------------------------------------------------------------------------------------------
-        strFilEstado = "(aCed LIKE " & PreparaStr(ctxtClaveEstado.Text & "*") & ")"
+        strFilEstado = "(aCed LIKE " & PreparaStr(Texto_Like(ctxtClaveEstado.Text) & "*") & ")"
 
 
         '----------------------------------------------------------------------------------------------------
         'Nombre.
         '----------------------------------------------------------------------------------------------------
-        strFilNom = "(aNom LIKE " & PreparaStr(txtNombre.Text & "*") & ")"
+        strFilNom = "(aNom LIKE " & PreparaStr(Texto_Like(txtNombre.Text) & "*") & ")"
     End Sub
 
 
@@ -954,7 +954,7 @@ Public Class frmCer_ConsultaClientes
         Catch ex As Exception
             'No exhibe msg.
         Finally
-            cmdCer.Dispose()
+            If Not cmdCer Is Nothing Then cmdCer.Dispose()
             cnnBDCerFec.Close()
             cnnBDCerFec.Dispose()
         End Try
@@ -1019,7 +1019,7 @@ Public Class frmCer_ConsultaClientes
         Finally
             cmdGrupos.Dispose()
             dapGrupos.Dispose()
-            darGrupos.Close()
+            If Not darGrupos Is Nothing Then darGrupos.Close()
 
             cnnBDCer.Close()
             cnnBDCer.Dispose()
@@ -1053,7 +1053,7 @@ Public Class frmCer_ConsultaClientes
         Finally
             cmdCiudades.Dispose()
             dapCiudades.Dispose()
-            darCiudades.Close()
+            If Not darCiudades Is Nothing Then darCiudades.Close()
 
             cnnBDCer.Close()
             cnnBDCer.Dispose()
@@ -1088,7 +1088,7 @@ Public Class frmCer_ConsultaClientes
         Finally
             cmdEstados.Dispose()
             dapEstados.Dispose()
-            darEstados.Close()
+            If Not darEstados Is Nothing Then darEstados.Close()
 
             cnnBDCer.Close()
             cnnBDCer.Dispose()

@@ -134,7 +134,7 @@ Partial Public Class frmCer_ConsultaDiasReg
         Finally
             cmdCer.Dispose()
             dapCer.Dispose()
-            darCer.Close()
+            If Not darCer Is Nothing Then darCer.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try

@@ -52,6 +52,7 @@ Public Class frmCer_ConsultaEstados
                     Asigna_campos()
                     Me.Close()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
             Case 4

@@ -59,6 +59,7 @@ Public Class frmCer_ConsultaGrupos
                     strActividad = "Reporte: Catálogo de Grupos"
                     Call Registra_seguridad()
                 Catch exc As Exception
+                    MessageBox.Show(exc.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
         End Select
 

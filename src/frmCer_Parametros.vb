@@ -58,6 +58,7 @@ Partial Public Class frmCer_Parametros
                     strActividad = "Modificación: Parámetros"
                     Registra_seguridad()
                 Catch exc
+                    MessageBox.Show(exc.Message.ToString, "Status", MessageBoxButtons.OK, MessageBoxIcon.Stop)
                 End Try
         End Select
     End Sub
@@ -132,8 +133,7 @@ Partial Public Class frmCer_Parametros
             cmdDatos.ExecuteNonQuery()
 
         Catch ex As Exception
-            MessageBox.Show("Error al actualizar datos:" & Err.Number & " " &
-                    Err.Description, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         Finally
             '   cerrar objetos de la conexión
             cmdDatos.Dispose()
@@ -176,7 +176,8 @@ Partial Public Class frmCer_Parametros
             modDep = strDep
             Beep()
         Catch exc
-            MessageBox.Show(exc.Message.ToString, "Status", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            ' The toolbar handler shows the error and skips the security log.
+            Throw
         Finally
             dapCer.Dispose()
         End Try

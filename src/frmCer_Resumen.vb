@@ -155,6 +155,7 @@ Public Class frmCer_Resumen
 
 
                     Catch exc As Exception
+                        MessageBox.Show(exc.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
 
             End Select
@@ -515,7 +516,7 @@ Public Class frmCer_Resumen
 
         Catch exc As Exception
         Finally
-            cmdCer.Dispose()
+            If Not cmdCer Is Nothing Then cmdCer.Dispose()
             cnnBDCerFec.Close()
             cnnBDCerFec.Dispose()
 
@@ -769,16 +770,16 @@ Public Class frmCer_Resumen
         strFilRangoFechas = "(aFea >= " & PreparaStr(dtpFecha1.Value.ToShortDateString) & " AND aFea <= " & PreparaStr(dtpFecha2.Value.ToShortDateString) & ")"
 
         'Grupo
-        strFilGrupo = "(aGpo LIKE " & PreparaStr(ctxtClaveGrupo.Text & "*") & ")"
+        strFilGrupo = "(aGpo LIKE " & PreparaStr(Texto_Like(ctxtClaveGrupo.Text) & "*") & ")"
 
         'Ciudad
-        strFilCiudad = "(aCci LIKE " & PreparaStr(ctxtClaveCiudad.Text & "*") & ")"
+        strFilCiudad = "(aCci LIKE " & PreparaStr(Texto_Like(ctxtClaveCiudad.Text) & "*") & ")"
 
         'Estado
-        strFilEstado = "(aCed LIKE " & PreparaStr(ctxtClaveEstado.Text & "*") & ")"
+        strFilEstado = "(aCed LIKE " & PreparaStr(Texto_Like(ctxtClaveEstado.Text) & "*") & ")"
 
         'Nombre
-        strFilNom = "(aNom LIKE " & PreparaStr(txtNombre.Text & "*") & ")"
+        strFilNom = "(aNom LIKE " & PreparaStr(Texto_Like(txtNombre.Text) & "*") & ")"
 
     End Sub
 
@@ -816,7 +817,7 @@ Public Class frmCer_Resumen
         Finally
             cmdGrupos.Dispose()
             dapGrupos.Dispose()
-            darGrupos.Close()
+            If Not darGrupos Is Nothing Then darGrupos.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -856,7 +857,7 @@ Public Class frmCer_Resumen
         Finally
             cmdCiudades.Dispose()
             dapCiudades.Dispose()
-            darCiudades.Close()
+            If Not darCiudades Is Nothing Then darCiudades.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -895,7 +896,7 @@ Public Class frmCer_Resumen
         Finally
             cmdEstados.Dispose()
             dapEstados.Dispose()
-            darEstados.Close()
+            If Not darEstados Is Nothing Then darEstados.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try
@@ -936,7 +937,7 @@ Public Class frmCer_Resumen
         Finally
             cmdClientes.Dispose()
             dapClientes.Dispose()
-            darClientes.Close()
+            If Not darClientes Is Nothing Then darClientes.Close()
             cnnBDCer.Close()
             cnnBDCer.Dispose()
         End Try

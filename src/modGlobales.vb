@@ -143,4 +143,12 @@ Public Module modGlobales
         claRegSeg.Registra_Seguridad()
     End Sub
 
+    ''' <summary>
+    ''' Texto tecleado para un LIKE de RowFilter: comodines y corchetes van entre corchetes para
+    ''' compararse tal cual, así "a*b" da "a[*]b".
+    ''' </summary>
+    Public Function Texto_Like(ByVal strValor As String) As String
+        Return Text.RegularExpressions.Regex.Replace(strValor, "[\[\]*%]", "[$0]")
+    End Function
+
 End Module
