@@ -39,4 +39,62 @@ Public Class PruebaArranque
         Assert.Empty(colMensajes)
     End Sub
 
+    ''' <summary>
+    ''' Sin servidor de base de datos cada pantalla avisa el error en su primera consulta y sigue
+    ''' abierta, y una baja cuya revisión no corrió se niega.
+    ''' </summary>
+    <Fact>
+    Public Sub SinBase_CadaPantallaAvisaYSigueAbierta()
+        Preparar()
+        Dim strCnn As String = modstrcnnBDCer
+        modstrcnnBDCer = "Data Source=127.0.0.1,1;User ID=sa;Password=;Initial Catalog=" + modstrBDCer + ";POOLING=FALSE;Connect Timeout=2"
+        Try
+            Dim frmEstados = Abrir(Of frmCer_AltaEstados)()
+            frmEstados.txtClaveEstado.Text = "001"
+            Boton(frmEstados.tbaPrincipal, 14)
+            Assert.Contains("Ya está asignado a una ciudad", colMensajes.Last())
+            frmEstados.Close()
+            Dim frmCiudades = Abrir(Of frmCer_AltaCiudades)()
+            frmCiudades.txtClaveCiudad.Text = "001"
+            Boton(frmCiudades.tbaPrincipal, 14)
+            Assert.Contains("Ya está asignado a un certificado", colMensajes.Last())
+            frmCiudades.Close()
+            Dim frmGrupos = Abrir(Of frmCer_AltaGrupos)()
+            frmGrupos.txtClaveGrupo.Text = "A01"
+            Boton(frmGrupos.tbaPrincipal, 14)
+            Assert.Contains("Ya está asignado a un certificado", colMensajes.Last())
+            frmGrupos.Close()
+            Dim frmLoc = Abrir(Of frmCer_AltaLoc)()
+            frmLoc.chkSta.Checked = True
+            frmLoc.txtClave.Text = "001"
+            frmLoc.Close()
+            Dim frmClientes = Abrir(Of frmCer_AltaClientes)()
+            frmClientes.txtClaveCer.Text = "1001"
+            Tecla(frmClientes.txtClaveCer, Keys.Enter)
+            Boton(frmClientes.tbaPrincipal, 18)
+            Assert.Contains("Tiene movimientos registrados", colMensajes.Last())
+            frmClientes.Close()
+            Dim frmDias = Abrir(Of frmCer_ConsultaDiasReg)()
+            frmDias.txtClave.Text = "1"
+            Tecla(frmDias.txtClave, Keys.Enter)
+            frmDias.Close()
+            AccionDialogo = Sub(frmDialogo As Form) modClaveGrupo = "A01"
+            Dim frmDetalle = Abrir(Of FrmCer_Detalle)()
+            frmDetalle.cmnConGpo.PerformClick()
+            frmDetalle.Close()
+            Dim frmResumen = Abrir(Of frmCer_Resumen)()
+            frmResumen.cmnConGpo.PerformClick()
+            frmResumen.Close()
+            Dim frmAnual = Abrir(Of frmCer_AnualCon)()
+            frmAnual.cmnConGpo.PerformClick()
+            frmAnual.Close()
+            Dim frmConsulta = Abrir(Of frmCer_ConsultaClientes)()
+            frmConsulta.cmnConGpo.PerformClick()
+            frmConsulta.Close()
+        Finally
+            modstrcnnBDCer = strCnn
+        End Try
+        Assert.Equal(4, CInt(Consulta("SELECT COUNT(*) FROM CerClientes")))
+    End Sub
+
 End Class

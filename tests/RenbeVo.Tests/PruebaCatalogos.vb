@@ -148,4 +148,66 @@ Public Class PruebaCatalogos
         frm.Close()
     End Sub
 
+    <Fact>
+    Public Sub ClaveVaciaONoNumerica_LaCajaDeClaveSigueAbierta()
+        Preparar()
+        Dim frmEstados = Abrir(Of frmCer_AltaEstados)()
+        Tecla(frmEstados.txtClaveEstado, Keys.Enter)
+        Assert.True(frmEstados.txtClaveEstado.Enabled)
+        frmEstados.Close()
+        Dim frmCiudades = Abrir(Of frmCer_AltaCiudades)()
+        Tecla(frmCiudades.txtClaveCiudad, Keys.Enter)
+        Assert.True(frmCiudades.txtClaveCiudad.Enabled)
+        frmCiudades.Close()
+        Dim frmGrupos = Abrir(Of frmCer_AltaGrupos)()
+        Tecla(frmGrupos.txtClaveGrupo, Keys.Down)
+        Assert.True(frmGrupos.txtClaveGrupo.Enabled)
+        frmGrupos.Close()
+        Dim frmLoc = Abrir(Of frmCer_AltaLoc)()
+        frmLoc.txtClave.Text = "abc"
+        Assert.Equal("Sólo números", frmLoc.ErrorProv.GetError(frmLoc.txtClave))
+        Assert.True(frmLoc.txtClave.Enabled)
+        frmLoc.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AltaDeClaveQueOtroUsuarioYaGrabo_AvisaSinBitacoraYConservaLaCaptura()
+        Preparar()
+        Dim frmEstados = Abrir(Of frmCer_AltaEstados)()
+        frmEstados.txtClaveEstado.Text = "009"
+        Ejecutar_Sql("INSERT INTO CerEstado VALUES ('009', 'Durango')")
+        frmEstados.cstrEstado.Text = "Chihuahua"
+        Boton(frmEstados.tbaPrincipal, 10)
+        Assert.Equal("Chihuahua", frmEstados.cstrEstado.Text)
+        frmEstados.Close()
+        Dim frmCiudades = Abrir(Of frmCer_AltaCiudades)()
+        frmCiudades.txtClaveCiudad.Text = "009"
+        Ejecutar_Sql("INSERT INTO CerCiudad VALUES ('009', 'Tepic', '002')")
+        frmCiudades.cstrCiudad.Text = "Zapopan"
+        frmCiudades.cstrClaveEstado.Text = "002"
+        Boton(frmCiudades.tbaPrincipal, 10)
+        Assert.Equal("Zapopan", frmCiudades.cstrCiudad.Text)
+        frmCiudades.Close()
+        Dim frmGrupos = Abrir(Of frmCer_AltaGrupos)()
+        frmGrupos.txtClaveGrupo.Text = "C01"
+        Ejecutar_Sql("INSERT INTO CerGrupo VALUES ('C01', 'Otros')")
+        frmGrupos.cstrGrupo.Text = "Socios"
+        Boton(frmGrupos.tbaPrincipal, 10)
+        Assert.Equal("Socios", frmGrupos.cstrGrupo.Text)
+        frmGrupos.Close()
+        Dim frmLoc = Abrir(Of frmCer_AltaLoc)()
+        frmLoc.txtClave.Text = "007"
+        Ejecutar_Sql("INSERT INTO CerLoc VALUES ('007', 'Otra', 'otra.local', '0', '" + StrDup(372, "0") + "', '1')")
+        frmLoc.cstrLoc.Text = "Sierra Sur"
+        frmLoc.cStrUrl.Text = "sur.sierra.local"
+        Boton(frmLoc.tbaPrincipal, 10)
+        Assert.Equal("Sierra Sur", frmLoc.cstrLoc.Text)
+        frmLoc.Close()
+        Assert.Equal(4, colMensajes.Count)
+        Assert.Equal(0, Bitacora("_", ""))
+        Assert.Equal("DurangoTepicOtrosOtra", Consulta("SELECT (SELECT CerEstado_Estado FROM CerEstado WHERE CerEstado_ClaveEstado = '009') || " + _
+            "(SELECT CerCiudad_Ciudad FROM CerCiudad WHERE CerCiudad_ClaveCiudad = '009') || (SELECT CerGrupo_Grupo FROM CerGrupo " + _
+            "WHERE CerGrupo_ClaveGrupo = 'C01') || (SELECT CerLoc_Nombre FROM CerLoc WHERE CerLoc_Clave = '007')"))
+    End Sub
+
 End Class

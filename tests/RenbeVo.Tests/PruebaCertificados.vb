@@ -89,6 +89,35 @@ Public Class PruebaCertificados
         frm.txtNombre.Text = "Bru"
         Assert.Equal("1002", davConsulta(0)("aCer"))
         Assert.Equal(1, davConsulta.Count)
+        frm.txtNombre.Text = "B[u"
+        Assert.Equal(0, davConsulta.Count)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ClaveVaciaGrupoInexistenteYAltaQueOtroUsuarioYaGrabo()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_AltaClientes)()
+        Tecla(frm.txtClaveCer, Keys.Enter)
+        Assert.True(frm.txtClaveCer.Enabled)
+        frm.txtClaveCer.Text = "1002"
+        Tecla(frm.txtClaveCer, Keys.Enter)
+        frm.ctxtClaveGrupo.Text = "A01"
+        frm.ctxtClaveGrupo.Text = "Z99"
+        Assert.Equal("", frm.lblGrupo.Text)
+        Boton(frm.tbaPrincipal, 14)
+        Assert.Equal("B01", Consulta("SELECT CerClientes_Grupo FROM CerClientes WHERE CerClientes_ClaveCer = '1002'"))
+        Boton(frm.tbaPrincipal, 16)
+        frm.txtClaveCer.Text = "2001"
+        Tecla(frm.txtClaveCer, Keys.Enter)
+        frm.ctxtNombre.Text = "Elena Mora"
+        frm.ctxtClaveCiudad.Text = "002"
+        frm.ctxtClaveGrupo.Text = "B01"
+        Ejecutar_Sql("INSERT INTO CerClientes (CerClientes_ClaveCer, CerClientes_Nombre) VALUES ('2001', 'Otro')")
+        Boton(frm.tbaPrincipal, 14)
+        Assert.Contains("Error al grabar cliente", colMensajes.Last())
+        Assert.Equal("Elena Mora", frm.ctxtNombre.Text)
+        Assert.Equal(0, CInt(Consulta("SELECT COUNT(*) FROM CerSeguridad")))
         frm.Close()
     End Sub
 

@@ -95,4 +95,35 @@ Public Class PruebaCierreAnual
         Assert.Equal(8, CInt(Consulta("SELECT COUNT(*) FROM CerCdx")))
     End Sub
 
+    <Fact>
+    Public Sub Cierre_CopiaOAdjuntoFallidoAbortaYDejaElAnoEnUso()
+        Preparar()
+        Dim strVector As String = modVectorAnos
+        Dim strBDAnt As String = modstrBDCer
+        Dim strBDNva As String = Mid(modstrBDCer, 1, 13) + Format(CInt(modAno) + 1, "0000")
+        Dim strLogNuevo As String = Path.Combine(Carpeta_Cer(), strBDNva + "_Log.LDF")
+        'Una carpeta donde iría la copia del log hace fallar la copia
+        Directory.CreateDirectory(Path.Combine(strLogNuevo, strBDAnt + "_Log.LDF"))
+        Try
+            Dim frm = Abrir(Of frmCer_CierreAnual)()
+            Boton(frm.tbaPrincipal, 3)
+            Assert.Equal("Proceso abortado.", frm.lblFinProceso.Text)
+            Assert.False(File.Exists(Path.Combine(Carpeta_Cer(), strBDNva + "_Data.MDF")))
+            Assert.Equal(8, CInt(Consulta("SELECT COUNT(*) FROM CerCdx")))
+            frm.Close()
+            Directory.Delete(strLogNuevo, True)
+            Consulta("SELECT 1", Replace(modstrcnnBDCer, strBDAnt, strBDNva))
+            frm = Abrir(Of frmCer_CierreAnual)()
+            Boton(frm.tbaPrincipal, 3)
+            Assert.Contains("Error al adjuntar la Base de Datos", colMensajes.Last())
+            Assert.Equal("Proceso abortado.", frm.lblFinProceso.Text)
+            Assert.Equal(strVector, Consulta("SELECT SegAnos_VectorAnos FROM SegAnos", modstrCnnBDSEG))
+            frm.Close()
+        Finally
+            If Directory.Exists(strLogNuevo) Then Directory.Delete(strLogNuevo, True)
+            Regresar_Ano(Mid(strVector, 1, 4), strVector, strBDAnt, strBDNva)
+        End Try
+        Assert.Equal(8, CInt(Consulta("SELECT COUNT(*) FROM CerCdx")))
+    End Sub
+
 End Class

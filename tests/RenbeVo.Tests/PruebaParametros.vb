@@ -78,4 +78,15 @@ Public Class PruebaParametros
         frm.Close()
     End Sub
 
+    <Fact>
+    Public Sub Parametros_IvaVacioAvisaYNoRegistra()
+        Preparar()
+        Dim frm = Abrir(Of frmCer_Parametros)()
+        frm.ctxtIva.Text = ""
+        Boton(frm.tbaPrincipal, 2)
+        Assert.Single(colMensajes)
+        Assert.Equal(0, CInt(Consulta("SELECT COUNT(*) FROM CerSeguridad")))
+        frm.Close()
+    End Sub
+
 End Class

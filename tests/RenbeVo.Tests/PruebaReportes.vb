@@ -29,6 +29,8 @@ Public Class PruebaReportes
         Boton(frm.tbaPrincipal, 2)
         Assert.Equal("", frm.txtClaveCer.Text)
         Assert.Equal("8", frm.lblTotal.Text)
+        frm.txtNombre.Text = "A*a"
+        Assert.Equal("0", frm.lblTotal.Text)
         frm.Close()
     End Sub
 
@@ -55,6 +57,8 @@ Public Class PruebaReportes
         Dim davResumen As DataView = frm.grdCdx.DataSource
         Assert.Equal("100.0000|500.0000|200.5000|399.5000|3", String.Join("|", davResumen(0)("aAnt"), davResumen(0)("aImp"), _
             davResumen(0)("aTot"), davResumen(0)("aSal"), davResumen(0)("aNum")))
+        frm.txtNombre.Text = "A*a"
+        Assert.Equal("0", frm.lblTotal.Text)
         frm.Close()
     End Sub
 
@@ -84,6 +88,9 @@ Public Class PruebaReportes
         frm.txtClaveCer.Text = "9"
         Assert.Equal("0", frm.lblTotal.Text)
         frm.txtClaveCer.Text = ""
+        frm.txtNombre.Text = "A*a"
+        Assert.Equal("0", frm.lblTotal.Text)
+        frm.txtNombre.Text = ""
         frm.ctxtClaveGrupo.Text = "A01"
         Assert.Equal("1001,1003", Claves(frm.grdCdx))
         Assert.Equal("2|121|0|80|250|100", String.Join("|", frm.lblTotal.Text, frm.lbl01.Text, frm.lbl02.Text, frm.lbl03.Text, frm.lbl06.Text, frm.lbl12.Text))
