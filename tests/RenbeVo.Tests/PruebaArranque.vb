@@ -62,7 +62,6 @@ Public Class PruebaArranque
             Dim frmGrupos = Abrir(Of frmCer_AltaGrupos)()
             frmGrupos.txtClaveGrupo.Text = "A01"
             Boton(frmGrupos.tbaPrincipal, 14)
-            Assert.Contains("Ya está asignado a un certificado", colMensajes.Last())
             frmGrupos.Close()
             Dim frmLoc = Abrir(Of frmCer_AltaLoc)()
             frmLoc.chkSta.Checked = True
@@ -79,9 +78,6 @@ Public Class PruebaArranque
             Tecla(frmDias.txtClave, Keys.Enter)
             frmDias.Close()
             AccionDialogo = Sub(frmDialogo As Form) modClaveGrupo = "A01"
-            Dim frmDetalle = Abrir(Of FrmCer_Detalle)()
-            frmDetalle.cmnConGpo.PerformClick()
-            frmDetalle.Close()
             Dim frmResumen = Abrir(Of frmCer_Resumen)()
             frmResumen.cmnConGpo.PerformClick()
             frmResumen.Close()

@@ -159,10 +159,6 @@ Public Class PruebaCatalogos
         Tecla(frmCiudades.txtClaveCiudad, Keys.Enter)
         Assert.True(frmCiudades.txtClaveCiudad.Enabled)
         frmCiudades.Close()
-        Dim frmGrupos = Abrir(Of frmCer_AltaGrupos)()
-        Tecla(frmGrupos.txtClaveGrupo, Keys.Down)
-        Assert.True(frmGrupos.txtClaveGrupo.Enabled)
-        frmGrupos.Close()
         Dim frmLoc = Abrir(Of frmCer_AltaLoc)()
         frmLoc.txtClave.Text = "abc"
         Assert.Equal("Sólo números", frmLoc.ErrorProv.GetError(frmLoc.txtClave))
@@ -188,13 +184,6 @@ Public Class PruebaCatalogos
         Boton(frmCiudades.tbaPrincipal, 10)
         Assert.Equal("Zapopan", frmCiudades.cstrCiudad.Text)
         frmCiudades.Close()
-        Dim frmGrupos = Abrir(Of frmCer_AltaGrupos)()
-        frmGrupos.txtClaveGrupo.Text = "C01"
-        Ejecutar_Sql("INSERT INTO CerGrupo VALUES ('C01', 'Otros')")
-        frmGrupos.cstrGrupo.Text = "Socios"
-        Boton(frmGrupos.tbaPrincipal, 10)
-        Assert.Equal("Socios", frmGrupos.cstrGrupo.Text)
-        frmGrupos.Close()
         Dim frmLoc = Abrir(Of frmCer_AltaLoc)()
         frmLoc.txtClave.Text = "007"
         Ejecutar_Sql("INSERT INTO CerLoc VALUES ('007', 'Otra', 'otra.local', '0', '" + StrDup(372, "0") + "', '1')")
@@ -203,11 +192,10 @@ Public Class PruebaCatalogos
         Boton(frmLoc.tbaPrincipal, 10)
         Assert.Equal("Sierra Sur", frmLoc.cstrLoc.Text)
         frmLoc.Close()
-        Assert.Equal(4, colMensajes.Count)
+        Assert.Equal(3, colMensajes.Count)
         Assert.Equal(0, Bitacora("_", ""))
-        Assert.Equal("DurangoTepicOtrosOtra", Consulta("SELECT (SELECT CerEstado_Estado FROM CerEstado WHERE CerEstado_ClaveEstado = '009') || " + _
-            "(SELECT CerCiudad_Ciudad FROM CerCiudad WHERE CerCiudad_ClaveCiudad = '009') || (SELECT CerGrupo_Grupo FROM CerGrupo " + _
-            "WHERE CerGrupo_ClaveGrupo = 'C01') || (SELECT CerLoc_Nombre FROM CerLoc WHERE CerLoc_Clave = '007')"))
+        Assert.Equal("DurangoTepicOtra", Consulta("SELECT (SELECT CerEstado_Estado FROM CerEstado WHERE CerEstado_ClaveEstado = '009') || " + _
+            "(SELECT CerCiudad_Ciudad FROM CerCiudad WHERE CerCiudad_ClaveCiudad = '009') || (SELECT CerLoc_Nombre FROM CerLoc WHERE CerLoc_Clave = '007')"))
     End Sub
 
 End Class

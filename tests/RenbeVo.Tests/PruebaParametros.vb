@@ -79,12 +79,18 @@ Public Class PruebaParametros
     End Sub
 
     <Fact>
-    Public Sub Parametros_IvaVacioAvisaYNoRegistra()
+    Public Sub Parametros_IvaVacioOFueraDeRangoAvisaYNoRegistra()
         Preparar()
+        Dim strIva As String = Consulta("SELECT CAST(CerPrm_Iva AS text) FROM CerPrm WHERE CerPrm_Clave = '0001'")
         Dim frm = Abrir(Of frmCer_Parametros)()
         frm.ctxtIva.Text = ""
         Boton(frm.tbaPrincipal, 2)
         Assert.Single(colMensajes)
+        frm.ctxtIva.Text = "1000000"
+        Boton(frm.tbaPrincipal, 2)
+        Assert.Equal(2, colMensajes.Count)
+        Assert.Equal(strIva, Consulta("SELECT CAST(CerPrm_Iva AS text) FROM CerPrm WHERE CerPrm_Clave = '0001'"))
+        Assert.NotEqual("1000000", modIva)
         Assert.Equal(0, CInt(Consulta("SELECT COUNT(*) FROM CerSeguridad")))
         frm.Close()
     End Sub

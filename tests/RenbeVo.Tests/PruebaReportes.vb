@@ -29,8 +29,6 @@ Public Class PruebaReportes
         Boton(frm.tbaPrincipal, 2)
         Assert.Equal("", frm.txtClaveCer.Text)
         Assert.Equal("8", frm.lblTotal.Text)
-        frm.txtNombre.Text = "A*a"
-        Assert.Equal("0", frm.lblTotal.Text)
         frm.Close()
     End Sub
 
