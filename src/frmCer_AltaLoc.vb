@@ -446,8 +446,8 @@ Sigue1:
         ActivarInactivar_controles(True)
 
         ' Pads a numeric key to three digits, so 7 becomes 007. Valida_ClaveLoc has refused a key
-        ' that is not numeric. Rewriting the text raises txtClave_TextChanged, which at three characters runs
-        ' this lookup again.
+        ' that is not numeric. Rewriting the text raises txtClave_TextChanged, which at three
+        ' characters runs this lookup again.
         txtClave.Text = Format(CInt(txtClave.Text), "000")
 
         Lee_Loc()
