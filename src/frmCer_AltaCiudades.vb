@@ -557,8 +557,6 @@ Partial Public Class frmCer_AltaCiudades
             cnnBDCer.Open()
             cmdDatos = New SqlCommand(strDatos, cnnBDCer)
             cmdDatos.ExecuteNonQuery()
-        Catch exp As Exception
-            Throw
         Finally
             cmdDatos.Dispose()
             cnnBDCer.Close()

@@ -641,8 +641,6 @@ Public Class frmCer_AltaClientes
             cnnBDCer.Open()
             cmdDatos = New SqlCommand(strDatos, cnnBDCer)
             cmdDatos.ExecuteNonQuery()
-        Catch ex As Exception
-            Throw
         Finally
             cmdDatos.Dispose()
             cnnBDCer.Close()

@@ -375,8 +375,6 @@ Public Class frmCer_AltaEstados
             cmdDatos.Parameters.AddWithValue("@ClaveEstado", PreparaStr(txtClaveEstado.Text))
             cmdDatos.Parameters.AddWithValue("@Estado", PreparaStr(cstrEstado.Text))
             cmdDatos.ExecuteNonQuery()
-        Catch oExcept As System.Exception
-            Throw
         Finally
             cmdDatos.Dispose()
             cnnBDCer.Close()

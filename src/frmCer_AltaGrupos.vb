@@ -308,8 +308,6 @@ Partial Public Class frmCer_AltaGrupos
             cmdDatos = New SqlClient.SqlCommand(strDatos, cnnBDCer) 'set the connection
             cmdDatos.ExecuteNonQuery()
 
-        Catch ex As Exception
-            Throw
         Finally
             cmdDatos.Dispose()
             cnnBDCer.Close()

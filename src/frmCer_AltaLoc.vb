@@ -527,10 +527,6 @@ Sigue1:
             Agrega_parametros(cmdDatos)
             cmdDatos.ExecuteNonQuery()
 
-        Catch ex As Exception
-
-            Throw
-
         Finally
 
             ' Clears the queue even when the command fails. Errors go back to the caller, which

@@ -132,8 +132,6 @@ Partial Public Class frmCer_Parametros
             End If
             cmdDatos.ExecuteNonQuery()
 
-        Catch ex As Exception
-            Throw
         Finally
             '   cerrar objetos de la conexión
             cmdDatos.Dispose()
@@ -143,7 +141,6 @@ Partial Public Class frmCer_Parametros
         End Try
     End Sub
     Private Sub Grabar_parametros()
-        Dim exc As Exception
 
         ' This works only because Option Strict Off allows an implicit conversion from text to
         ' Decimal.
@@ -175,9 +172,7 @@ Partial Public Class frmCer_Parametros
             modCon = strCon
             modDep = strDep
             Beep()
-        Catch exc
-            ' The toolbar handler shows the error and skips the security log.
-            Throw
+            ' An error goes on to the toolbar handler, which shows it and skips the security log.
         Finally
             dapCer.Dispose()
         End Try
