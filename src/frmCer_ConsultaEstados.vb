@@ -72,6 +72,7 @@ Public Class frmCer_ConsultaEstados
                     Registra_seguridad()
 
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End Try
         End Select
