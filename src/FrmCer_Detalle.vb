@@ -512,7 +512,7 @@ Partial Public Class FrmCer_Detalle
     Private Sub Calcula_totales()
 
         Inicializa_tot()
-        intJ = CInt(Val(davCdx.Count.ToString))
+        intJ = davCdx.Count
 
         ' Compute is only run when the table has rows. Otherwise all three totals stay at 0 from
         ' Inicializa_tot.

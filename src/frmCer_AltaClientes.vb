@@ -521,7 +521,7 @@ Public Class frmCer_AltaClientes
             cnnBDCer.ConnectionString = modstrcnnBDCer
             cnnBDCer.Open()
 
-            strClientes = "SELECT * FROM CerClientes WHERE CerClientes_ClaveCer = " + PreparaStr(txtClaveCer.Text.ToString)
+            strClientes = "SELECT * FROM CerClientes WHERE CerClientes_ClaveCer = " + PreparaStr(txtClaveCer.Text)
             cmdClientes = New SqlCommand(strClientes, cnnBDCer)
             dapClientes.SelectCommand = New SqlCommand(strClientes, cnnBDCer)
             darClientes = cmdClientes.ExecuteReader

@@ -520,7 +520,7 @@ Public Class frmCer_AnualCon
     ' the reset it would keep the previous filter's value.
     Inicializa_tot()
 
-    intJ = CInt(Val(davCdx.Count.ToString))
+    intJ = davCdx.Count
 
     ' With an empty table, Compute is not called and every total shows 0.
     If datCdx.Rows.Count <> 0 Then
@@ -788,8 +788,8 @@ Public Class frmCer_AnualCon
         strFilVerif = "(aSta = " + PreparaStr("0") + ")" ' No verificados
     End Select
 
-    strFecha1 = Format(CType(dtpFecha1.Value.Date, Date), "yyyyMMdd")
-    strFecha2 = Format(CType(dtpFecha2.Value.Date, Date), "yyyyMMdd")
+    strFecha1 = Format(dtpFecha1.Value.Date, "yyyyMMdd")
+    strFecha2 = Format(dtpFecha2.Value.Date, "yyyyMMdd")
 
     ' ToShortDateString follows the current culture's date format, so the text of these literals
     ' changes with the machine's regional settings.

@@ -258,7 +258,7 @@ Public Class frmCer_CierreAnual
 
         pbar1.PerformStep()
 
-        strNuevoAno = Format(Val(modAno) + 1, "0000").ToString
+        strNuevoAno = Format(Val(modAno) + 1, "0000")
         ' The new name is the first 13 characters of the current name plus the 4-digit year. With
         ' modAno "2023", Val gives 2023, plus 1 is 2024, formatted "2024". A non-numeric modAno
         ' gives Val 0 and the year "0001".
@@ -578,7 +578,7 @@ Public Class frmCer_CierreAnual
     Private Sub Copiar_BaseDatos()
 
         strBDAnt = modstrBDCer
-        strNuevoAno = Format(Val(modAno) + 1, "0000").ToString
+        strNuevoAno = Format(Val(modAno) + 1, "0000")
         strBDNva = Mid(modstrBDCer, 1, 13) + strNuevoAno
 
         'Cambiar directorio de trabajo de la base de datos nueva

@@ -485,7 +485,7 @@ Public Class frmCer_ConsultaClientes
                 ' got.
                 lblTotal.Text = CType(datCliente.Compute("COUNT(aCer)", strFiltro), String)
                 ' "###0" uses no grouping: 1234 shows as "1234" and 0 as "0".
-                lblTotal.Text = Format(CInt(lblTotal.Text), "###0").ToString
+                lblTotal.Text = Format(CInt(lblTotal.Text), "###0")
             Catch ex As Exception
 
             End Try

@@ -527,7 +527,7 @@ Public Class frmCer_Resumen
     'Procedimiento para calcular totales
     Private Sub Calcula_totales()
         Inicializa_tot()
-        intJ = Val(davCdx.Count.ToString)
+        intJ = davCdx.Count
 
 
         ' Compute uses the same strFiltro as the view, so the totals match the visible rows. When
